@@ -69,7 +69,7 @@ Partial Public Class frmKalendar
     lblTyden.Text = " " & DatePart(DateInterval.WeekOfYear, zac, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) & ". týden"
 
     ' Výpočet pořadí serie
-    ser = DateDiff(DateInterval.Day, "1.1." & Year(datumTed), zac)
+    ser = DateDiff(DateInterval.Day, CDate("1.1." & Year(datumTed)), zac)
 
     With setNastaveni.tbNastaveni(0)
       If .SerFirst = 0 Then
@@ -112,7 +112,7 @@ Partial Public Class frmKalendar
       End If
 
       setForeColor(i, ColorTranslator.FromOle(RGB(255, 255, 255)))
-      setText("den", i, Day(celtyden))
+      setText("den", i, DateAndTime.Day(celtyden))
 
       If celtyden = datumTed Then
         setForeColor(i, ColorTranslator.FromOle(RGB(255, 255, 0)))
@@ -131,8 +131,8 @@ Partial Public Class frmKalendar
         End If
       Next
 
-      setText("jmeniny", i, " " & findJmeno(Day(celtyden), Month(celtyden)))
-      setText("svatky", i, " " & Svatek(Day(celtyden), Month(celtyden)))
+      setText("jmeniny", i, " " & findJmeno(DateAndTime.Day(celtyden), Month(celtyden)))
+      setText("svatky", i, " " & Svatek(DateAndTime.Day(celtyden), Month(celtyden)))
       setTag(i, celtyden)
       i = i + 1
     Loop
