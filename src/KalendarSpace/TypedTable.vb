@@ -30,12 +30,8 @@ Public MustInherit Class TypedTable(Of TRow As DataRow)
         End Get
     End Property
 
-    ''' <summary>
-    ''' A row deleted after it was read from a file stays in Rows until the changes are accepted,
-    ''' and its values can no longer be read, so For Each walks the current rows only.
-    ''' </summary>
     Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-        Return Rows.Cast(Of TRow).Where(Function(r) r.RowState <> DataRowState.Deleted).GetEnumerator
+        Return Rows.GetEnumerator
     End Function
 
     Protected Overrides Function GetRowType() As Type
