@@ -108,7 +108,7 @@ Partial Public Class frmKalendar
         ' Synchronized is read in FormClosing to decide whether to warn before uploading.
         Text = MeCaption & " (synchronizován)"
         Synchronized = True
-        If Synchronizing.GetUpperBound(0) > 1 Then
+        If Synchronizing.GetUpperBound(0) > 0 Then
             Dim Synchr As New frmSynch
             Synchr.Show()
         End If
@@ -279,9 +279,8 @@ Partial Public Class frmKalendar
                 Try
                     Dim AESS As New StringEncryption("")
                     Dim password As String = AESS.Decrypt(.Password)
-                    ' Port 21 is fixed; ConnType 1 selects active mode and any other value selects
-                    ' passive.
-                    If FTPU.ConnectToServer(.FTPserver, 21, If(.ConnType = 1, KFTP.ConnectionModes.Active, KFTP.ConnectionModes.Passive), .Username, password) Then
+                    ' ConnType 1 selects active mode and any other value selects passive.
+                    If FTPU.ConnectToServer(.FTPserver, .ConnPort, If(.ConnType = 1, KFTP.ConnectionModes.Active, KFTP.ConnectionModes.Passive), .Username, password) Then
                         For Each pth As String In setpath
                             If pth <> .FTPserver And pth <> RemoteXmlName Then
                                 If FTPU.SetWorkingDir(pth) = False Then

@@ -82,6 +82,11 @@ Public Class frmSynch
                     End If
             End Select
         Next
+        ' The note boxes are reloaded from the table first, or Propocet would write their old text
+        ' back over the applied rows.
+        My.Forms.frmKalendar.loadNotes()
+        My.Forms.frmKalendar.Propocet()
+        My.Forms.frmKalendar.ReloadComboBoxNarozenin()
 
         Me.Close()
     End Sub
