@@ -1,7 +1,7 @@
 Namespace KalendarSpace
 ''' <summary>
-''' Birthday list setDatabaze.tbNarozeniny in a grid bound to the table: a person is added on the
-''' last line, changed in place and deleted with the Delete key.
+''' Birthday list setDatabaze.tbNarozeniny: a person is added with the boxes below the grid,
+''' changed in the grid bound to the table and deleted there with the Delete key.
 ''' </summary>
 Friend Class frmEditace
 
@@ -13,8 +13,26 @@ Friend Class frmEditace
     End Sub
 
     ''' <summary>
-    ''' The name is the key of the table, so a second person of the same name, an empty name or a
-    ''' date that is not one is refused here and the row stays open for correction.
+    ''' The name is the key of the table, so a second person of the same name is refused.
+    ''' </summary>
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If txtJmeno.Text = "" Or Not IsDate(txtDatum.Text) Then
+            MessageBox.Show("Vyplňte jméno a datum narození.", "Narozeniny", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        Try
+            setDatabaze.tbNarozeniny.AddtbNarozeninyRow(txtJmeno.Text, CDate(txtDatum.Text))
+        Catch ex As ConstraintException
+            MessageBox.Show("Osoba tohoto jména už v seznamu je.", "Narozeniny", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
+        txtJmeno.Text = ""
+        txtDatum.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' A change in the grid that gives a name already in the list, an empty name or a date that is
+    ''' not one is refused here and the cell stays open for correction.
     ''' </summary>
     Private Sub dgvNarozeniny_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgvNarozeniny.DataError
         e.ThrowException = False
