@@ -14,6 +14,8 @@ Public Module UI
     Public ReadOnly Messages As New List(Of String)
 
     Private Sub Start()
+        ' A request to close left in the shared memory by an earlier run would close every window.
+        IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath, "ZJS"))
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 Host = New Form
@@ -103,6 +105,8 @@ Public Module UI
                 setDatabaze = New dsDatabaze
                 setKalendar = New dsKalendar
                 Synchronized = False
+                xmlRemote = ""
+                RemoteXmlName = "KalendarRem.xml"
                 f = Global.My.MyProject.Forms.frmKalendar
                 f.Show()
             End Sub)
@@ -117,5 +121,42 @@ Public Module UI
         For Each name As String In {"KalendarSet.xml", "KalendarDat.xml", "kalendar.xml"}
             IO.File.Delete(IO.Path.Combine(Application.StartupPath, name))
         Next
+    End Sub
+End Module
+
+''' <summary>
+''' Mouse and key events as the window system raises them, and the program run as its own process.
+''' </summary>
+Public Module Raise
+    Public Sub Mouse(ByVal c As Control, ByVal handler As String, ByVal button As MouseButtons, Optional ByVal delta As Integer = 0)
+        c.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(MouseEventArgs)}, Nothing) _
+            .Invoke(c, {New MouseEventArgs(button, 1, 5, 5, delta)})
+    End Sub
+
+    Public Sub Click(ByVal c As Control)
+        c.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault
+    End Function
+
+    Public Function DataFile(ByVal name As String) As String
+        Return IO.Path.Combine(Application.StartupPath, name)
+    End Function
+
+    ''' <summary>Starts Kalendar.exe as a user does, in its own process.</summary>
+    Public Function StartProgram(ByVal ParamArray args() As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", String.Join(" ", {DataFile("Kalendar.exe")}.Concat(args))) With {.UseShellExecute = False})
+    End Function
+
+    ''' <summary>Waits for a window of that title and presses a key in it, as a user would.</summary>
+    Public Sub PressIn(ByVal title As String, ByVal key As String)
+        ' xdotool matches titles as plain text here: give an ASCII part of the title.
+        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim id As String = search.StandardOutput.ReadLine
+        search.WaitForExit()
+        Process.Start("xdotool", "windowfocus " & id).WaitForExit()
+        Process.Start("xdotool", "key " & key).WaitForExit()
     End Sub
 End Module
