@@ -1,7 +1,6 @@
 Public Class StartTests
     <Fact>
     Public Sub FirstStartShowsTodaysWeekAndKonecWritesTheFiles()
-        DeleteDataFiles()
         Dim f As frmKalendar = StartCalendar()
         Assert.Equal(" " & DatePart(DateInterval.WeekOfYear, Today, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) & ". týden", [Get](Function() f.lblTyden.Text))
         Run(Sub() f.smiKonec.PerformClick())
@@ -11,14 +10,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub NoteAndWindowPositionAreThereAtTheNextStart()
-        DeleteDataFiles()
         Dim f As frmKalendar = StartCalendar()
         Run(Sub()
                 f._txtPoznamky_2.Text = "Porada v deset"
                 f.Left = 40
                 f.smiKonec.PerformClick()
             End Sub)
-        f = StartCalendar()
+        f = StartCalendar(False)
         Assert.Equal("Porada v deset", [Get](Function() f._txtPoznamky_2.Text))
         Assert.Equal(40, [Get](Function() f.Left))
         CloseCalendar(f)
@@ -35,7 +33,7 @@ Public Class StartTests
         legacy.tbPoznamky.AddtbPoznamkyRow(Today.AddDays(-30), "Porada")
         legacy.WriteXml(DataFile("kalendar.xml"))
 
-        Dim f As frmKalendar = StartCalendar()
+        Dim f As frmKalendar = StartCalendar(False)
         Dim row As Integer = Weekday(Today, FirstDayOfWeek.Monday)
         Assert.Contains("Eva Nováková (" & (Today.Year - 1990) & ")", [Get](Function() f.Controls("_lblNarozeniny_" & row).Text))
         Assert.Equal("Zubař", [Get](Function() f.Controls("_txtPoznamky_" & row).Text))

@@ -95,12 +95,16 @@ Public Module UI
     End Function
 
     ''' <summary>
-    ''' A new main window on fresh data: the files beside the program as the test left them, the
-    ''' data sets emptied, as at a start of the program.
+    ''' A new main window, as at a start of the program: the data sets emptied, the files beside
+    ''' the program deleted first unless the test keeps them.
     ''' </summary>
-    Public Function StartCalendar() As frmKalendar
+    Public Function StartCalendar(Optional ByVal fresh As Boolean = True) As frmKalendar
         Dim f As frmKalendar = Nothing
+        If fresh Then DeleteDataFiles()
         Run(Sub()
+                For Each open As frmKalendar In Application.OpenForms.OfType(Of frmKalendar).ToList
+                    open.Close()
+                Next
                 setNastaveni = New dsNastaveni
                 setDatabaze = New dsDatabaze
                 setKalendar = New dsKalendar
@@ -153,9 +157,15 @@ Public Module Raise
     ''' <summary>Waits for a window of that title and presses a key in it, as a user would.</summary>
     Public Sub PressIn(ByVal title As String, ByVal key As String)
         ' xdotool matches titles as plain text here: give an ASCII part of the title.
-        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim id As String = search.StandardOutput.ReadLine
-        search.WaitForExit()
+        Dim id As String = Nothing
+        Dim until As Date = Now.AddSeconds(20)
+        Do While String.IsNullOrEmpty(id)
+            If Now > until Then Throw New TimeoutException("no window " & title)
+            Thread.Sleep(200)
+            Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            id = search.StandardOutput.ReadLine
+            search.WaitForExit()
+        Loop
         Process.Start("xdotool", "windowfocus " & id).WaitForExit()
         Process.Start("xdotool", "key " & key).WaitForExit()
     End Sub
