@@ -103,7 +103,7 @@ Public Module UI
         If fresh Then DeleteDataFiles()
         Run(Sub()
                 For Each open As frmKalendar In Application.OpenForms.OfType(Of frmKalendar).ToList
-                    open.Close()
+                    CloseCalendar(open)
                 Next
                 setNastaveni = New dsNastaveni
                 setDatabaze = New dsDatabaze
@@ -117,8 +117,17 @@ Public Module UI
         Return f
     End Function
 
+    ''' <summary>
+    ''' Closes the main window as Konec does. The dialogs it showed are disposed with it: left to
+    ''' Mono's finalizer they fail at the end of the run.
+    ''' </summary>
     Public Sub CloseCalendar(ByVal f As frmKalendar)
-        Run(Sub() f.Close())
+        Run(Sub()
+                f.Close()
+                For Each owned As Form In f.OwnedForms
+                    owned.Dispose()
+                Next
+            End Sub)
     End Sub
 
     Public Sub DeleteDataFiles()
@@ -139,6 +148,13 @@ Public Module Raise
 
     Public Sub Click(ByVal c As Control)
         c.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The Delete key pressed in a grid, on its selected rows.</summary>
+    Public Sub DeleteKey(ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        grid.Rows(row).Selected = True
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New KeyEventArgs(Keys.Delete)})
     End Sub
 
     Public Function OpenForm(Of T As Form)() As T
