@@ -1,11 +1,4 @@
 Public Class DialogTests
-    ''' <summary>Opens a dialog from the main window's menu and waits for it.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal item As ToolStripMenuItem) As T
-        Post(Sub() item.PerformClick())
-        WaitFor(Function() OpenForm(Of T)() IsNot Nothing AndAlso OpenForm(Of T)().Visible)
-        Return [Get](Function() OpenForm(Of T)())
-    End Function
-
     <Fact>
     Public Sub BirthdaysEditorAddsRefusesASecondNameAndDeletes()
         Dim f As frmKalendar = StartCalendar()
@@ -78,9 +71,9 @@ Public Class DialogTests
         Assert.Equal("Kalendář  Version 3.0.1", [Get](Function() about.lblApp.Text))
         Assert.Equal("Copyright © 2003-2006 by Jan Novák.", [Get](Function() about.lblCop.Text))
         Post(Sub() Raise.Click(about.lblLic))
-        WaitFor(Function() OpenForm(Of frmReport)() IsNot Nothing AndAlso OpenForm(Of frmReport)().Visible)
-        Assert.Contains("Copyright © 2003-2006 by Jan Novák.", [Get](Function() OpenForm(Of frmReport)().txtLicence.Text))
-        Run(Sub() OpenForm(Of frmReport)().btnClose.PerformClick())
+        Dim report As frmReport = Dialog(Of frmReport)()
+        Assert.Contains("Copyright © 2003-2006 by Jan Novák.", [Get](Function() report.txtLicence.Text))
+        Run(Sub() report.btnClose.PerformClick())
         WaitFor(Function() OpenForm(Of frmReport)() Is Nothing)
         Run(Sub() Raise.Click(about.picLog))
         WaitFor(Function() OpenForm(Of frmVyrobil)() Is Nothing)

@@ -50,8 +50,8 @@ Public Module UI
     End Function
 
     ''' <summary>
-    ''' Queues answers for the next dialogs: a DialogResult for a message box, a String typed into
-    ''' an input box (Nothing cancels it).
+    ''' Queues answers for the next dialogs: a DialogResult for a message box or a colour dialog,
+    ''' a String typed into an input box (Nothing cancels it) or a file name for a file dialog.
     ''' </summary>
     Public Sub Answer(ByVal ParamArray results() As Object)
         SyncLock Answers
@@ -73,7 +73,7 @@ Public Module UI
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If Not f.Visible Then Continue For
             Dim kind As String = f.GetType.Name
-            If kind <> "MessageBoxForm" AndAlso Not kind.Contains("InputBox") Then Continue For
+            If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" AndAlso Not kind.Contains("InputBox") Then Continue For
             Dim answer As Object
             SyncLock Answers
                 If Answers.Count = 0 Then Return
@@ -82,7 +82,14 @@ Public Module UI
             If kind = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = CType(answer, DialogResult)
+            ElseIf kind = "DialogForm" AndAlso TypeOf answer Is String Then
+                ' A file dialog: the name goes into its editable box, then Open or Save.
+                AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = CStr(answer)
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+            ElseIf kind = "DialogForm" Then
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = CType(answer, DialogResult).ToString).PerformClick()
             Else
+                Messages.Add(AllControls(f).OfType(Of Label).First.Text)
                 Dim box As TextBox = AllControls(f).OfType(Of TextBox).First
                 box.Text = CStr(answer)
                 f.DialogResult = If(answer Is Nothing, DialogResult.Cancel, DialogResult.OK)
@@ -100,11 +107,11 @@ Public Module UI
     ''' </summary>
     Public Function StartCalendar(Optional ByVal fresh As Boolean = True) As frmKalendar
         Dim f As frmKalendar = Nothing
+        For Each open As frmKalendar In [Get](Function() Application.OpenForms.OfType(Of frmKalendar).ToList)
+            CloseCalendar(open)
+        Next
         If fresh Then DeleteDataFiles()
         Run(Sub()
-                For Each open As frmKalendar In Application.OpenForms.OfType(Of frmKalendar).ToList
-                    CloseCalendar(open)
-                Next
                 setNastaveni = New dsNastaveni
                 setDatabaze = New dsDatabaze
                 setKalendar = New dsKalendar
@@ -124,11 +131,28 @@ Public Module UI
     Public Sub CloseCalendar(ByVal f As frmKalendar)
         Run(Sub()
                 f.Close()
-                For Each owned As Form In f.OwnedForms
-                    owned.Dispose()
+                For Each d As Form In Dialogs
+                    d.Dispose()
                 Next
+                Dialogs.Clear()
             End Sub)
     End Sub
+
+    Private ReadOnly Dialogs As New List(Of Form)
+
+    ''' <summary>Waits for a window of the program to show and returns it.</summary>
+    Public Function Dialog(Of T As Form)() As T
+        WaitFor(Function() OpenForm(Of T)() IsNot Nothing AndAlso OpenForm(Of T)().Visible)
+        Dim d As T = [Get](Function() OpenForm(Of T)())
+        If Not Dialogs.Contains(d) Then Dialogs.Add(d)
+        Return d
+    End Function
+
+    ''' <summary>Opens a dialog from the main window's menu and waits for it.</summary>
+    Public Function Open(Of T As Form)(ByVal item As ToolStripMenuItem) As T
+        Post(Sub() item.PerformClick())
+        Return Dialog(Of T)()
+    End Function
 
     Public Sub DeleteDataFiles()
         For Each name As String In {"KalendarSet.xml", "KalendarDat.xml", "kalendar.xml"}
