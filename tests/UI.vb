@@ -73,7 +73,9 @@ Public Module UI
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If Not f.Visible Then Continue For
             Dim kind As String = f.GetType.Name
-            If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" AndAlso Not kind.Contains("InputBox") Then Continue For
+
+            ' Mono's InputBox is a plain Form.
+            If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" AndAlso f.GetType IsNot GetType(Form) Then Continue For
             Dim answer As Object
             SyncLock Answers
                 If Answers.Count = 0 Then Return
@@ -90,9 +92,8 @@ Public Module UI
                 AllControls(f).OfType(Of Button).First(Function(b) b.Text = CType(answer, DialogResult).ToString).PerformClick()
             Else
                 Messages.Add(AllControls(f).OfType(Of Label).First.Text)
-                Dim box As TextBox = AllControls(f).OfType(Of TextBox).First
-                box.Text = CStr(answer)
-                f.DialogResult = If(answer Is Nothing, DialogResult.Cancel, DialogResult.OK)
+                AllControls(f).OfType(Of TextBox).First.Text = CStr(answer)
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = If(answer Is Nothing, "Cancel", "OK")).PerformClick()
             End If
         Next
     End Sub
@@ -125,10 +126,16 @@ Public Module UI
     End Function
 
     ''' <summary>
-    ''' Closes the main window as Konec does. The dialogs it showed are disposed with it: left to
-    ''' Mono's finalizer they fail at the end of the run.
+    ''' Closes the dialogs a test left open, then the main window as Konec does. The dialogs are
+    ''' disposed with it: left to Mono's finalizer they fail at the end of the run.
     ''' </summary>
     Public Sub CloseCalendar(ByVal f As frmKalendar)
+        Run(Sub()
+                For Each d As Form In Dialogs.AsEnumerable.Reverse
+                    d.Close()
+                Next
+            End Sub)
+        WaitFor(Function() Dialogs.All(Function(d) Not d.Visible))
         Run(Sub()
                 f.Close()
                 For Each d As Form In Dialogs
@@ -170,7 +177,8 @@ Public Module Raise
             .Invoke(c, {New MouseEventArgs(button, 1, 5, 5, delta)})
     End Sub
 
-    Public Sub Click(ByVal c As Control)
+    ''' <summary>A click on a control or a tool strip item, without opening its drop-down.</summary>
+    Public Sub Click(ByVal c As Object)
         c.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 

@@ -416,6 +416,9 @@ Partial Public Class frmKalendar
         BitBlt(dc2, 0, 0, ClientRectangle.Width, ClientRectangle.Height, dc1, 0, 0, 13369376)
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        ' Disposed here: Mono's finalizer would release them after memoryImage and crash.
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
         Me.TopMost = False
     End Sub
     ''' <summary>
