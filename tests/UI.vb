@@ -12,6 +12,7 @@ Public Module UI
     Private ReadOnly Answers As New Queue(Of Object)
     ''' <summary>Texts of the message boxes answered so far, newest last.</summary>
     Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Unanswered As New Dictionary(Of Form, Date)
 
     Private Sub Start()
         ' A request to close left in the shared memory by an earlier run would close every window.
@@ -76,11 +77,19 @@ Public Module UI
 
             ' Mono's InputBox is a plain Form.
             If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" AndAlso f.GetType IsNot GetType(Form) Then Continue For
-            Dim answer As Object
+            Dim answer As Object = DialogResult.Cancel
             SyncLock Answers
-                If Answers.Count = 0 Then Return
-                answer = Answers.Dequeue
+                If Answers.Count > 0 Then
+                    answer = Answers.Dequeue
+                ElseIf Not Unanswered.ContainsKey(f) Then
+                    Unanswered(f) = Now
+                    Continue For
+                ElseIf Now < Unanswered(f).AddSeconds(5) Then
+                    Continue For
+                End If
             End SyncLock
+            ' A dialog that no test expected is cancelled after a while, so that its test fails
+            ' instead of waiting for ever.
             If kind = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = CType(answer, DialogResult)
@@ -92,8 +101,9 @@ Public Module UI
                 AllControls(f).OfType(Of Button).First(Function(b) b.Text = CType(answer, DialogResult).ToString).PerformClick()
             Else
                 Messages.Add(AllControls(f).OfType(Of Label).First.Text)
-                AllControls(f).OfType(Of TextBox).First.Text = CStr(answer)
-                AllControls(f).OfType(Of Button).First(Function(b) b.Text = If(answer Is Nothing, "Cancel", "OK")).PerformClick()
+                Dim typed As String = TryCast(answer, String)
+                AllControls(f).OfType(Of TextBox).First.Text = typed
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = If(typed Is Nothing, "Cancel", "OK")).PerformClick()
             End If
         Next
     End Sub

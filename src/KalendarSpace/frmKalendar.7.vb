@@ -25,14 +25,14 @@ Partial Public Class frmKalendar
                 ' FindByDatum looks up by primary key, so there is at most one note row per date.
                 RowNote = .FindByDatum(dtDatum)
                 ' Clearing a textbox deletes that day's row. With Synch True, a row whose text
-                ' differs from the textbox beyond letter case wins and overwrites the textbox.
-                ' Otherwise the textbox text is written to the row, including changes of case
-                ' only.
+                ' differs from the textbox beyond letter case, an empty textbox included, wins and
+                ' overwrites the textbox. Otherwise the textbox text is written to the row,
+                ' including changes of case only.
                 If TagOfTextBox = "" Then
                     'Note is empty
                     If Not IsNothing(RowNote) Then
                         'Note is empty and the row is present, so :
-                        RowNote.Delete()
+                        If Synch Then setText("poznamky", a, RowNote.Poznamka) Else RowNote.Delete()
                     End If
                 Else
                     '-note is NOT empty
