@@ -20,7 +20,7 @@ Public Class dsKalendar
     End Property
 
     ''' <summary>
-    ''' The settings row of the older version.
+    ''' The settings table of the older version, one row with the nine columns VersionTransfer reads.
     ''' </summary>
     Public Class tbNastaveniDataTable
         Inherits TypedTable(Of tbNastaveniRow)
@@ -43,93 +43,15 @@ Public Class dsKalendar
         End Function
     End Class
 
+    ''' <summary>
+    ''' The settings row of the older version: the first nine columns of today's row, read the same way.
+    ''' </summary>
     Public Class tbNastaveniRow
-        Inherits DataRow
+        Inherits dsNastaveni.tbNastaveniRow
 
         Friend Sub New(ByVal builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property Version() As Integer
-            Get
-                Return CInt(Me("Version"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("Version") = value
-            End Set
-        End Property
-
-        Public Property Left() As Integer
-            Get
-                Return CInt(Me("Left"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("Left") = value
-            End Set
-        End Property
-
-        Public Property Top() As Integer
-            Get
-                Return CInt(Me("Top"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("Top") = value
-            End Set
-        End Property
-
-        Public Property Launch() As Integer
-            Get
-                Return CInt(Me("Launch"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("Launch") = value
-            End Set
-        End Property
-
-        Public Property Datum() As Date
-            Get
-                Return CDate(Me("Datum"))
-            End Get
-            Set(ByVal value As Date)
-                Me("Datum") = value
-            End Set
-        End Property
-
-        Public Property SerFirst() As Integer
-            Get
-                Return CInt(Me("SerFirst"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("SerFirst") = value
-            End Set
-        End Property
-
-        Public Property SerNext() As Integer
-            Get
-                Return CInt(Me("SerNext"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("SerNext") = value
-            End Set
-        End Property
-
-        Public Property SerYear() As Integer
-            Get
-                Return CInt(Me("SerYear"))
-            End Get
-            Set(ByVal value As Integer)
-                Me("SerYear") = value
-            End Set
-        End Property
-
-        Public Property Picture() As String
-            Get
-                Return CStr(Me("Picture"))
-            End Get
-            Set(ByVal value As String)
-                Me("Picture") = value
-            End Set
-        End Property
     End Class
 End Class
 End Namespace
