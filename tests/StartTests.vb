@@ -27,7 +27,7 @@ Public Class StartTests
         DeleteDataFiles()
         Dim legacy As New dsKalendar
         legacy.tbNastaveni.Rows.Add(290, 30, 30, 0, Today.AddDays(-3), 0, 0, 0, "")
-        legacy.tbNarozeniny.AddtbNarozeninyRow("Eva Nováková", New Date(1990, Today.Month, Today.Day))
+        legacy.tbNarozeniny.AddtbNarozeninyRow("Eva Nováková", New Date(1992, Today.Month, Today.Day))
         legacy.tbNarozeniny.AddtbNarozeninyRow("Jan Dvořák", New Date(1985, 1, 2))
         legacy.tbPoznamky.AddtbPoznamkyRow(Today, "Zubař")
         legacy.tbPoznamky.AddtbPoznamkyRow(Today.AddDays(-30), "Porada")
@@ -35,7 +35,7 @@ Public Class StartTests
 
         Dim f As frmKalendar = StartCalendar(False)
         Dim row As Integer = Weekday(Today, FirstDayOfWeek.Monday)
-        Assert.Contains("Eva Nováková (" & (Today.Year - 1990) & ")", [Get](Function() f.Controls("_lblNarozeniny_" & row).Text))
+        Assert.Contains("Eva Nováková (" & (Today.Year - 1992) & ")", [Get](Function() f.Controls("_lblNarozeniny_" & row).Text))
         Assert.Equal("Zubař", [Get](Function() f.Controls("_txtPoznamky_" & row).Text))
         Assert.False(IO.File.Exists(DataFile("kalendar.xml")))
         Dim data As New dsDatabaze
