@@ -33,9 +33,5 @@ Public MustInherit Class TypedTable(Of TRow As DataRow)
     Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
         Return Rows.GetEnumerator
     End Function
-
-    Protected Overrides Function GetRowType() As Type
-        Return GetType(TRow)
-    End Function
 End Class
 End Namespace
