@@ -45,13 +45,19 @@ Public Class WeekViewTests
 
     <Fact>
     Public Sub WeekAcrossTheYearShowsBothMonthsAndYears()
-        Dim f As frmKalendar = Show(StartCalendar(), #12/31/2026#)
+        Dim f As frmKalendar = StartCalendar()
+        Run(Sub() setDatabaze.tbNarozeniny.AddtbNarozeninyRow("Petr Malý", #1/2/1980#))
+        Show(f, #12/31/2026#)
         Assert.Equal(" Prosinec / Leden", Text(f, "lblHlavniNadpis"))
         Assert.Equal("2026 / 27", Text(f, "lblRok"))
         Assert.Equal(" 53. týden", Text(f, "lblTyden"))
         Assert.Equal("28", Text(f, "_lblDen_1"))
         Assert.Equal("3", Text(f, "_lblDen_7"))
         Assert.Equal(" Nový rok, Den obnovy samostatného českého státu", Text(f, "_lblSvatky_5"))
+        Assert.Equal(" Petr Malý (47)", Text(f, "_lblNarozeniny_6"))
+        ' The week from Monday 29 December 2025 has its Thursday in 2026: week 1.
+        Show(f, #12/29/2025#)
+        Assert.Equal(" 1. týden", Text(f, "lblTyden"))
         Show(f, #10/28/2026#)
         Assert.Equal(" Říjen / Listopad", Text(f, "lblHlavniNadpis"))
         Assert.Equal("2026", Text(f, "lblRok"))

@@ -66,7 +66,8 @@ Partial Public Class frmKalendar
       celtyden = DateAdd(DateInterval.Day, a, datumTed)
       If Weekday(celtyden, FirstDayOfWeek.Sunday) = 1 Then Exit For
     Next
-    lblTyden.Text = " " & DatePart(DateInterval.WeekOfYear, zac, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) & ". týden"
+    ' The week is numbered by its Thursday, as the Czech calendar counts.
+    lblTyden.Text = " " & DatePart(DateInterval.WeekOfYear, DateAdd(DateInterval.Day, 3, zac), FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) & ". týden"
 
     ' Výpočet pořadí serie
     ser = DateDiff(DateInterval.Day, CDate("1.1." & Year(datumTed)), zac)
@@ -124,9 +125,9 @@ Partial Public Class frmKalendar
           Dim zal1 As String
           Dim font1 As Drawing.FontStyle = Drawing.FontStyle.Bold
           Dim size1 As Integer = 12
-          ' Several birthdays on one day are appended to the same label. The age uses datumTed's
-          ' year, not the year of the shown day, so someone born in 1990 shows 34 throughout 2024.
-          zal1 = getText("narozeniny", i) & " " & db.Jmeno & " (" & CStr(datumTed.Year - db.Datum.Year) & ")"
+          ' Several birthdays on one day are appended to the same label, with the age in the
+          ' year of the shown day.
+          zal1 = getText("narozeniny", i) & " " & db.Jmeno & " (" & CStr(celtyden.Year - db.Datum.Year) & ")"
           setText("narozeniny", i, zal1)
         End If
       Next
