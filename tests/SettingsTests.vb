@@ -14,17 +14,27 @@ Public Class SettingsTests
                 datumTed = #12/16/2026#
                 f.Propocet()
             End Sub)
-        ' Days from 1 January: 14 December is 347, minus the first day 5 gives 342, and 343 is a
-        ' multiple of 7: Tuesday.
-        Assert.Equal("-x-----", Markers(f))
-        Assert.Same([Get](Function() f.picZ.Image), [Get](Function() f._picS_2.Image))
+        ' Monday 5 January is the first day, and Monday 14 December is 343 days, 49 weeks, later.
+        Assert.Equal("x------", Markers(f))
+        Assert.Same([Get](Function() f.picZ.Image), [Get](Function() f._picS_1.Image))
         Run(Sub() f.smiDalsi.PerformClick())
-        Assert.Equal("-x-----", Markers(f))
+        Assert.Equal("x------", Markers(f))
         Run(Sub()
                 setNastaveni.tbNastaveni(0).SerNext = 3
                 f.Propocet()
             End Sub)
-        Assert.Equal("--x--x-", Markers(f))
+        Assert.Equal("-x--x--", Markers(f))
+        Run(Sub()
+                setNastaveni.tbNastaveni(0).SerNext = 7
+                datumTed = #1/5/2026#
+                f.Propocet()
+            End Sub)
+        Assert.Equal("x------", Markers(f))
+        Run(Sub()
+                setNastaveni.tbNastaveni(0).SerFirst = 4
+                f.Propocet()
+            End Sub)
+        Assert.Equal("------x", Markers(f))
         CloseCalendar(f)
     End Sub
 
@@ -60,18 +70,26 @@ Public Class SettingsTests
         Dim f As frmKalendar = StartCalendar()
         Run(Sub()
                 With setNastaveni.tbNastaveni(0)
-                    .SerFirst = 3
-                    .SerNext = 4
-                    .SerYear = Year(Now) - 1
+                    .SerFirst = 5
+                    .SerNext = 10
+                    .SerYear = Year(Now) - 2
                 End With
             End Sub)
         CloseCalendar(f)
         Answer(DialogResult.OK)
         f = StartCalendar(False)
         Assert.Equal("Služby byly automaticky přenastaveny vzhledem k novému roku.", Messages.Last)
-        Dim days As Integer = CInt(DateDiff(DateInterval.Day, New Date(Year(Now) - 1, 1, 1), New Date(Year(Now) - 1, 12, 31)))
-        Assert.Equal(4 - days Mod 4, setNastaveni.tbNastaveni(0).SerFirst)
+        Dim first As New Date(Year(Now) - 2, 1, 5)
+        Do While first.Year < Year(Now)
+            first = first.AddDays(10)
+        Loop
+        Assert.Equal(first.Day, setNastaveni.tbNastaveni(0).SerFirst)
         Assert.Equal(Year(Now), setNastaveni.tbNastaveni(0).SerYear)
+        Run(Sub()
+                datumTed = first
+                f.Propocet()
+            End Sub)
+        Assert.Equal("x"c, Markers(f)(Weekday(first, FirstDayOfWeek.Monday) - 1))
         CloseCalendar(f)
     End Sub
 

@@ -178,15 +178,14 @@ Partial Public Class frmKalendar
                 'JE to jino nez novy rok, ZMENIT
                 'do promenne SER davam rozdil o pocet sluzeb v mezidobi
                 For a = 0 To Year(Now) - .SerYear - 1
-                    ' DateDiff counts the days between 1 January and 31 December, so each elapsed
-                    ' year adds 364, or 365 in a leap year, not the full year length. The
+                    ' Each elapsed year adds its full length, 1 January to 1 January. The
                     ' "d.m.yyyy" strings are parsed by CDate under the current culture.
-                    ser += CInt(DateDiff(DateInterval.Day, CDate("1.1." & (.SerYear + a)), CDate("31.12." & (.SerYear + a))))
+                    ser += CInt(DateDiff(DateInterval.Day, CDate("1.1." & (.SerYear + a)), CDate("1.1." & (.SerYear + a + 1))))
                 Next
-                ' Mod binds tighter than subtraction, so this is SerNext - (ser Mod SerNext),
-                ' which gives a value from 1 to SerNext. A SerNext of zero makes Mod throw. With
-                ' SerNext 4 and ser 729, 729 Mod 4 is 1 and SerFirst becomes 3.
-                .SerFirst = .SerNext - ser Mod .SerNext 'ze zbytku to nastavim na sluzbu
+                ' Days from the old first day to the new 1 January are ser - SerFirst + 1, so the
+                ' new first day is a value from 1 to SerNext. A SerNext of zero makes Mod throw.
+                ' With SerFirst 5, SerNext 7 and ser 365, 360 Mod 7 is 3 and SerFirst becomes 4.
+                .SerFirst = .SerNext - (ser - .SerFirst) Mod .SerNext 'ze zbytku to nastavim na sluzbu
                 .SerYear = Now.Year
                 MsgBox("Služby byly automaticky přenastaveny vzhledem k novému roku.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, Text)
             End If

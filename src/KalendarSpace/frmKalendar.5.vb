@@ -76,7 +76,7 @@ Partial Public Class frmKalendar
       If .SerFirst = 0 Then
         ser = 0
       Else
-        ser = ser - CShort(.SerFirst)
+        ser = ser - CShort(.SerFirst) + 1
       End If
       disser = CShort(.SerNext)
     End With
@@ -101,9 +101,8 @@ Partial Public Class frmKalendar
     Do While i <= 7
       celtyden = DateAdd(DateInterval.Day, i - 1, zac)
 
-      ' No markers are shown this week when ser is zero, whether from SerFirst = 0 or from the
-      ' subtraction, or when SerNext is zero.
-      If disser <> 0 And ser <> 0 Then
+      ' No markers are shown when SerFirst or SerNext is zero.
+      If disser <> 0 And setNastaveni.tbNastaveni(0).SerFirst <> 0 Then
         ' Marks each day whose offset from the series start is a multiple of SerNext. With SerNext
         ' 7 and ser 35, the Monday (i = 1) is marked.
         If ((ser + i) - 1) Mod disser = 0 Then
