@@ -47,6 +47,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub DatabaseWithoutASettingsFileIsShownAndKeptByKonec()
+        DeleteDataFiles()
+        Dim data As New dsDatabaze
+        data.tbNarozeniny.AddtbNarozeninyRow("Petr Malý", Today.AddYears(-40))
+        data.tbPoznamky.AddtbPoznamkyRow(Today, "Zubař")
+        data.WriteXml(DataFile("KalendarDat.xml"))
+        Dim f As frmKalendar = StartCalendar(False)
+        Dim row As Integer = Weekday(Today, FirstDayOfWeek.Monday)
+        Assert.Contains("Petr Malý (40)", [Get](Function() f.Controls("_lblNarozeniny_" & row).Text))
+        Assert.Equal("Zubař", [Get](Function() f.Controls("_txtPoznamky_" & row).Text))
+        Run(Sub() f.smiKonec.PerformClick())
+        data = New dsDatabaze
+        data.ReadXml(DataFile("KalendarDat.xml"))
+        Assert.Equal(1, data.tbNarozeniny.Count)
+        Assert.Equal(1, data.tbPoznamky.Count)
+    End Sub
+
+    <Fact>
     Public Sub UnreadableSettingsFileIsDeletedOnYesAndTheProgramEnds()
         DeleteDataFiles()
         IO.File.WriteAllText(DataFile("KalendarSet.xml"), "<dsNastaveni><tbNastaveni>")

@@ -77,6 +77,9 @@ Partial Public Class frmKalendar
             rowNastaveni.Version = CInt(CStr(vi.FileMajorPart) & CStr(vi.FileMinorPart) & CStr(vi.FileBuildPart))
             rowNastaveni.Datum = Now
             setNastaveni.tbNastaveni.AddtbNastaveniRow(rowNastaveni)
+            If IsFile(xmlDatabaze) Then
+                setDatabaze.ReadXml(xmlDatabaze)
+            End If
         End If
         vi = Nothing
 
