@@ -77,6 +77,9 @@ Public Class DialogTests
         WaitFor(Function() OpenForm(Of frmReport)() Is Nothing)
         Run(Sub() Raise.Click(about.picLog))
         WaitFor(Function() OpenForm(Of frmVyrobil)() Is Nothing)
+        Open(Of frmVyrobil)(f.smiAbout)
+        PressIn("O programu", "Escape")
+        WaitFor(Function() OpenForm(Of frmVyrobil)() Is Nothing)
         CloseCalendar(f)
     End Sub
 End Class

@@ -134,6 +134,7 @@ Partial Class frmVyrobil
         Me.Controls.Add(Me.lblApp)
         Me.Controls.Add(Me.picLog)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Name = "frmVyrobil"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
