@@ -8,6 +8,8 @@ Public Class ColourTests
         Dim f As frmKalendar = StartCalendar()
         Dim d As frmBarvy = Open(Of frmBarvy)(f.smiColours)
         Assert.Equal({"původní návrh"}, Profiles(d))
+        ' The list stands beside the "Profil barev" button, not on it or hidden.
+        Assert.True([Get](Function() d.cbxProfil.ComboBox.Visible AndAlso d.cbxProfil.ComboBox.Left >= d.ddbBarvy.Bounds.Right))
         Dim coral As Integer = Color.Coral.ToArgb
         Assert.Equal(coral, [Get](Function() d.lblMesicNew.BackColor.ToArgb))
         Answer(DialogResult.OK)

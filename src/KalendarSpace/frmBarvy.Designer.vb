@@ -354,6 +354,7 @@ Partial Class frmBarvy
         'ddbBarvy
         '
         Me.ddbBarvy.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ddbBarvy.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.ddbBarvy.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.miAdd, Me.miDel, Me.miExport, Me.miImport})
         Me.ddbBarvy.Image = CType(resources.GetObject("ddbBarvy.Image"), System.Drawing.Image)
         Me.ddbBarvy.ImageTransparentColor = System.Drawing.Color.Magenta
