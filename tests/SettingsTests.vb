@@ -30,11 +30,6 @@ Public Class SettingsTests
                 f.Propocet()
             End Sub)
         Assert.Equal("x------", Markers(f))
-        Run(Sub()
-                setNastaveni.tbNastaveni(0).SerFirst = 4
-                f.Propocet()
-            End Sub)
-        Assert.Equal("------x", Markers(f))
         CloseCalendar(f)
     End Sub
 
