@@ -34,8 +34,10 @@ Partial Public Class frmKalendar
         xmlDatabaze = Application.StartupPath
         xmlNastaveni = xmlDatabaze
         xmlFile = xmlDatabaze
+        xmlRemote = xmlDatabaze
 
-        If WinName = "Vista" Or WinName = "XP" Or WinName = "7" Then
+        ' Windows newer than 7 is not named above, but keeps its data in the user's folders too.
+        If WinName = "Vista" Or WinName = "XP" Or WinName = "7" Or (WinName = "" And Environment.OSVersion.Platform = PlatformID.Win32NT) Then
             xmlDatabaze = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ObvoZo"
             If Not IsFolder(xmlDatabaze) Then Directory.CreateDirectory(xmlDatabaze)
             xmlNastaveni = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\ObvoZo"
@@ -146,7 +148,7 @@ Partial Public Class frmKalendar
             ' "server/a/b/f.xml" enters a, then b, and downloads f.xml.
             Dim arr As String() = Split(.ConnString, "/")
             RemoteXmlName = arr(UBound(arr))
-            xmlRemote &= RemoteXmlName
+            xmlRemote = GetPath(xmlRemote) & "\" & RemoteXmlName
             Dim FTP As New KFTP
             Try
                 Dim Encryption As New StringEncryption("")
