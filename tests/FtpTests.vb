@@ -196,6 +196,28 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub StartWithADatabaseOfAnotherPasswordShowsTheFailureAndReleasesItsFiles()
+        DeleteDataFiles()
+        IO.File.Delete(DataFile("KalendarRem.xml2"))
+        NetworkSettings(21, True)
+        Dim plain As String = IO.Path.GetTempFileName
+        Dim remote As New dsDatabaze
+        remote.tbPoznamky.AddtbPoznamkyRow(#12/16/2026#, "Jiné heslo")
+        remote.WriteXml(plain)
+        Call New FileEncryption("jine" & "pass2xmlfile").Encrypt(plain, Server.Database)
+        Dim shown As Integer = Messages.Count
+        Answer(DialogResult.No)
+        Dim f As frmKalendar = StartCalendar(False)
+        WaitFor(Function() Messages.Count > shown)
+        Assert.EndsWith(NR & "Chcete přejít do nastavení synchronizace?", Messages.Last)
+        Assert.False(Synchronized)
+        ' The decrypted side file lies beside the program and is closed again.
+        IO.File.Open(DataFile("KalendarRem.xml2"), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+        Run(Sub() setNastaveni.tbNastaveni(0).SaveNetwork = False)
+        CloseCalendar(f)
+    End Sub
+
+    <Fact>
     Public Sub ExitUploadsTheEncryptedDatabaseOnTheSavedPort()
         DeleteDataFiles()
         NetworkSettings(2121, False)

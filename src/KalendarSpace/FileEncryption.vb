@@ -89,15 +89,19 @@ Public Class FileEncryption
                 csCryptoStream = New CryptoStream(fsOutput, cspRijndael.CreateDecryptor(bytKey, bytIV), CryptoStreamMode.Write)
         End Select
 
-        While lngBytesProcessed < lngFileLength
-            intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
-            csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
-            lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
-        End While
+        ' A wrong password throws at Close, so both files are closed in Finally.
+        Try
+            While lngBytesProcessed < lngFileLength
+                intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
+                csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
+                lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
+            End While
 
-        csCryptoStream.Close()
-        fsInput.Close()
-        fsOutput.Close()
+            csCryptoStream.Close()
+        Finally
+            fsInput.Close()
+            fsOutput.Close()
+        End Try
     End Sub
 End Class
 End Namespace

@@ -181,7 +181,13 @@ Partial Public Class frmKalendar
         smiSave.Enabled = True
         Select Case threadSynchOutput
             Case "proSynchronize"
-                proSynchronize()
+                Try
+                    proSynchronize()
+                Catch ex As Exception
+                    ' A download that does not decrypt fails as any other synchronization.
+                    threadSynchOutput = ex.Message
+                    threadSynch_RunWorkerCompleted(sender, e)
+                End Try
             Case Else
                 If MessageBox.Show(threadSynchOutput & NR & "Chcete přejít do nastavení synchronizace?", "Vzdálená synchronizace", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     Dim synch As New frmSave
