@@ -48,6 +48,12 @@ Public Class SettingsTests
                 d.cmdOK.PerformClick()
             End Sub)
         Assert.Equal("První den musí být větší než nula.", Messages.Last)
+        Answer(DialogResult.OK)
+        Run(Sub()
+                d.txtFirst.Text = ""
+                d.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal("První den i interval musí být celá čísla.", Messages.Last)
         Assert.True([Get](Function() d.Visible))
         Answer(picture)
         Run(Sub()

@@ -9,13 +9,16 @@ Friend Class frmSluzby
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        If IsNumeric(txtNext.Text) And IsNumeric(txtFirst.Text) Then
-            ' Runs only when both fields are numeric; a first day below 1 is rejected only if the
-            ' interval is positive.
+        ' Whole numbers only: under Mono's cs-CZ culture IsNumeric takes an empty text for one.
+        If Integer.TryParse(txtNext.Text, Nothing) And Integer.TryParse(txtFirst.Text, Nothing) Then
+            ' A first day below 1 is rejected only if the interval is positive.
             If CInt(txtNext.Text) > 0 And CInt(txtFirst.Text) < 1 Then
                 MsgBox("První den musí být větší než nula.", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "Kalendář")
                 Exit Sub
             End If
+        Else
+            MsgBox("První den i interval musí být celá čísla.", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "Kalendář")
+            Exit Sub
         End If
         With setNastaveni.tbNastaveni.Item(0)
             .SerFirst = CInt(txtFirst.Text)
