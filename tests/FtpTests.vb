@@ -88,6 +88,9 @@ Public Class FtpTests
     Public Sub ConnectionTestGivesItsMessagesAndStoresGoodSettingsEncrypted()
         Dim f As frmKalendar = StartCalendar()
         Dim d As frmSave = Open(Of frmSave)(f.smiSave)
+        ' Without saving to the server, saving here cannot be switched off.
+        Run(Sub() d.ckbLocal.Checked = False)
+        Assert.True([Get](Function() d.ckbLocal.Checked))
         Dim Apply = Sub(user As String, password As String, place As String)
                         Answer(DialogResult.OK)
                         Run(Sub()

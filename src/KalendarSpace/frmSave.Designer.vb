@@ -211,7 +211,7 @@ Partial Class frmSave
         'nudPort
         '
         Me.nudPort.Location = New System.Drawing.Point(104, 204)
-        Me.nudPort.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.nudPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudPort.Name = "nudPort"
         Me.nudPort.Size = New System.Drawing.Size(39, 20)
         Me.nudPort.TabIndex = 13

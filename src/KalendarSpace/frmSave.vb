@@ -55,6 +55,10 @@ Public Class frmSave
 
         ckbLocal.Font = New Font("Microsoft Sans Serif", 8, If(ckbLocal.Checked, FontStyle.Bold, FontStyle.Regular))
 
+        If Not ckbNetwork.Checked And Not ckbLocal.Checked Then
+            ckbLocal.Checked = True
+        End If
+
     End Sub
 
     Private Sub ckbNetwork_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbNetwork.CheckedChanged
@@ -187,6 +191,7 @@ Public Class frmSave
                     ftpCon.CloseConnection()
                     onoff(True)
                 Catch ex As Exception
+                    ftpCon.CloseConnection()
                     onoff(True)
                     MessageBox.Show(ex.Message, "Test připojení", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
