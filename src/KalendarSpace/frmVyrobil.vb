@@ -19,6 +19,7 @@ Friend Class frmVyrobil
 		Dim PrepsaniReport As New frmReport
 
 		PrepsaniReport.ShowDialog(Me)
+		PrepsaniReport.Dispose()
 	End Sub
 
     Private Sub frmVyrobil_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -125,10 +125,9 @@ Module modKalendar
         oInfo = New System.IO.FileInfo(FullNamePath)
         Try
             If oInfo.Exists = True Then oInfo.Delete()
+            KillFile = 1
         Catch ex As Exception
             If Info = True Then MsgBox(ex.Message, vbExclamation, ex.Source)
-        Finally
-            KillFile = 1
         End Try
     End Function
     Public Function IsFolder(ByVal Folder As String) As Boolean
@@ -173,7 +172,7 @@ Module modKalendar
     Public Function GetPath(ByRef FullNamePath As String) As String
         '--- ziskani cesty souboru
         If FullNamePath = "" Then Exit Function
-        GetPath = Left$(FullNamePath, FullNamePath.LastIndexOf("\"))
+        GetPath = Left$(FullNamePath, Math.Max(FullNamePath.LastIndexOf("\"), 0))
     End Function
 End Module
 End Namespace
