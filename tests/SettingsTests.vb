@@ -113,6 +113,7 @@ Public Class SettingsTests
                 d.btnOK.PerformClick()
             End Sub)
         Assert.Equal("", clsNGSRegistry.QueryRegValue(2, RunKey, "nornenexKalendar"))
+        Assert.Equal("ne", clsNGSRegistry.QueryRegValue(2, RunKey & "\Chybi", "nornenexKalendar", "ne"))
         Assert.Equal(0, setNastaveni.tbNastaveni(0).Launch)
         CloseCalendar(f)
     End Sub

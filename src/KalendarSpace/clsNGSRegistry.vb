@@ -80,6 +80,7 @@ Module clsNGSRegistry
             regKey = regKey.OpenSubKey(strKey, True)
         Catch
             CreateValue = False
+            regKey = Nothing
         End Try
         If Not regKey Is Nothing Then
             regKey.SetValue(strValName, objVal)
@@ -105,7 +106,10 @@ Module clsNGSRegistry
 
         regKey = GetRegKey(lngrootkey)
 
-        If regKey.OpenSubKey(strKey).SubKeyCount > 0 Then
+        Dim subKey As RegistryKey = regKey.OpenSubKey(strKey)
+        Dim intCount As Integer = subKey.SubKeyCount
+        subKey.Close()
+        If intCount > 0 Then
             regKey.DeleteSubKeyTree(strKey)
         Else
             regKey.DeleteSubKey(strKey)
@@ -148,7 +152,7 @@ Module clsNGSRegistry
         Try
             regKey = regKey.OpenSubKey(strKey)
             If regKey Is Nothing Then
-                Return ""
+                Return objDefault
             End If
             objValue = regKey.GetValue(strValName, objDefault)
             QueryRegValue = objValue
@@ -171,6 +175,7 @@ Module clsNGSRegistry
                 Return arrNames
             End If
             QueryRegNames = regKey.GetValueNames
+            regKey.Close()
         Catch
             Return arrNames
         End Try
@@ -188,6 +193,7 @@ Module clsNGSRegistry
                 Return arrNames
             End If
             QueryRegKeys = regKey.GetSubKeyNames
+            regKey.Close()
         Catch
             Return arrNames
         End Try
