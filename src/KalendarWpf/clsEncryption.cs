@@ -93,7 +93,10 @@ namespace KalendarWpf
                     ProjectData.SetProjectError(ex);
                     ProjectData.ClearProjectError();
                 }
-                cryptoTransform.Dispose();
+                finally
+                {
+                    cryptoTransform.Dispose();
+                }
                 str = "";
                 return str;
             }
@@ -106,17 +109,27 @@ namespace KalendarWpf
                     streamWriter.Write(sText);
                 }
             }
+            cryptoTransform1.Dispose();
             str = Convert.ToBase64String(memoryStream1.ToArray());
             return str;
         }
         private void CryptFile(bool bEncrypt, string in_file, string out_file)
         {
-            using (FileStream fileStream = new FileStream(in_file, FileMode.Open, FileAccess.Read))
+            try
             {
-                using (FileStream fileStream1 = new FileStream(out_file, FileMode.Create, FileAccess.Write))
+                using (FileStream fileStream = new FileStream(in_file, FileMode.Open, FileAccess.Read))
                 {
-                    this.CryptStream(bEncrypt, fileStream, fileStream1);
+                    using (FileStream fileStream1 = new FileStream(out_file, FileMode.Create, FileAccess.Write))
+                    {
+                        this.CryptStream(bEncrypt, fileStream, fileStream1);
+                    }
                 }
+            }
+            catch
+            {
+                // A failed decrypt leaves no truncated output behind.
+                File.Delete(out_file);
+                throw;
             }
         }
         private void CryptStream(bool bEncrypt, Stream in_stream, Stream out_stream)
@@ -147,12 +160,10 @@ namespace KalendarWpf
                     }
                 }
             }
-            catch (Exception ex)
+            finally
             {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
+                cryptoTransform.Dispose();
             }
-            cryptoTransform.Dispose();
             return;
         }
         private MemoryStream CryptStream(bool bEncrypt, MemoryStream in_stream)
@@ -170,19 +181,16 @@ namespace KalendarWpf
             {
                 using (CryptoStream cryptoStream = new CryptoStream(in_stream, cryptoTransform, CryptoStreamMode.Read))
                 {
-                    using (StreamReader streamReader = new StreamReader(cryptoStream))
-                    {
-                        byte[] bytes = (new UTF8Encoding()).GetBytes(streamReader.ReadToEnd());
-                        this.memStream = new MemoryStream(bytes);
-                    }
+                    // The bytes are copied as they are: cipher text is no UTF-8 text.
+                    this.memStream = new MemoryStream();
+                    cryptoStream.CopyTo(this.memStream);
+                    this.memStream.Position = 0;
                 }
             }
-            catch (Exception ex)
+            finally
             {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
+                cryptoTransform.Dispose();
             }
-            cryptoTransform.Dispose();
             return this.memStream;
         }
     }

@@ -42,6 +42,8 @@ namespace KalendarWpf
         private string Slozka;
         private bool RefreshTried = false;
         private bool FileExist = false;
+        // True while the listing is of the folder Slozka, not of the root.
+        private bool VeSlozce = false;
         #endregion
 
         #region public declarations
@@ -362,6 +364,7 @@ namespace KalendarWpf
         private void RequestList(string upload_location)
         {
             //získat adresáře
+            VeSlozce = upload_location != "me/skydrive";
             string requestUrl = apiUrl + upload_location + "/files?access_token=" + Token;
             WebClient webClient = new WebClient();
             webClient.Headers.Add("Content-Type", "");
@@ -434,10 +437,11 @@ namespace KalendarWpf
             }
             else
             { //file
-                if (one.name == myFile.Name(Cesta, true))
+                // With a named folder, a file of the same name in the root is not the one looked for.
+                if (one.name == myFile.Name(Cesta, true) && (string.IsNullOrEmpty(Slozka) || VeSlozce))
                 {
-                    // An upload never reaches a file match from a listing of the target folder,
-                    // because it uploads as soon as the folder is found.
+                    // An upload never reaches a file match: it lists only the root, and only
+                    // with a named folder.
                     FileExist = true;
                     if (Work == Task.Download)
                         StartDownload(one.upload_location);

@@ -116,6 +116,7 @@ namespace KalendarWpf
 			{
 				ProjectData.SetProjectError(ex);
 				boolReturnValue = false;
+				regKeys = null;
 				ProjectData.ClearProjectError();
 			}
 			if (regKeys != null)
@@ -144,7 +145,10 @@ namespace KalendarWpf
 			else
 			{
 				RegistryKey rk = GetRegKey(lngrootkey);
-				if (rk.OpenSubKey(strKey).SubKeyCount > 0)
+				RegistryKey subKey = rk.OpenSubKey(strKey);
+				int intCount = subKey.SubKeyCount;
+				subKey.Close();
+				if (intCount > 0)
 				{
 					rk.DeleteSubKeyTree(strKey);
 				}
@@ -199,7 +203,7 @@ namespace KalendarWpf
 				regKeys = regKeys.OpenSubKey(strKey);
 				if (regKeys == null)
 				{
-					QueryRegValue = "";
+					QueryRegValue = objDefault;
 					return QueryRegValue;
 				}
 				else
@@ -235,6 +239,7 @@ namespace KalendarWpf
 				else
 				{
 					QueryRegNames = regKey.GetValueNames();
+					regKey.Close();
 				}
 			}
 			catch (Exception ex)
@@ -263,6 +268,7 @@ namespace KalendarWpf
 				else
 				{
 					QueryRegKeys = regKey.GetSubKeyNames();
+					regKey.Close();
 				}
 			}
 			catch (Exception ex)

@@ -68,7 +68,12 @@ namespace KalendarWpf.My {
                             "");
                     }
                     s_WindowBeingCreated.Add(typeof(T), null);
-                    return new T();
+                    try {
+                        return new T();
+                    }
+                    finally {
+                        s_WindowBeingCreated.Remove(typeof(T));
+                    }
                 }
                 else {
                     return instance;
