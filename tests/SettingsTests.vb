@@ -14,6 +14,8 @@ Public Class SettingsTests
                 datumTed = #12/16/2026#
                 f.Propocet()
             End Sub)
+        ' Left to Mono's finalizer, a closed dialog would end the program.
+        WaitFor(Function() d.IsDisposed)
         ' Monday 5 January is the first day, and Monday 14 December is 343 days, 49 weeks, later.
         Assert.Equal("x------", Markers(f))
         Assert.Same([Get](Function() f.picZ.Image), [Get](Function() f._picS_1.Image))

@@ -7,7 +7,8 @@ Friend Class frmEditace
 
     Private Sub frmEditace_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Forms.frmKalendar.Icon
-        dgvNarozeniny.DataSource = setDatabaze.tbNarozeniny
+        ' A view of its own: Mono's grid, once disposed, closes the view it showed.
+        dgvNarozeniny.DataSource = New DataView(setDatabaze.tbNarozeniny)
         dgvNarozeniny.Columns("Jmeno").HeaderText = "Jméno"
         dgvNarozeniny.Columns("Datum").HeaderText = "Datum narození"
     End Sub
@@ -47,7 +48,7 @@ Friend Class frmEditace
     ''' The week view and the birthday find list show the changed list.
     ''' </summary>
     Private Sub frmEditace_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        BindingContext(setDatabaze.tbNarozeniny).EndCurrentEdit()
+        BindingContext(dgvNarozeniny.DataSource).EndCurrentEdit()
         My.Forms.frmKalendar.ReloadComboBoxNarozenin()
         My.Forms.frmKalendar.Propocet()
     End Sub

@@ -192,6 +192,7 @@ Partial Public Class frmKalendar
                 If MessageBox.Show(threadSynchOutput & NR & "Chcete přejít do nastavení synchronizace?", "Vzdálená synchronizace", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     Dim synch As New frmSave
                     synch.ShowDialog(Me)
+                    synch.Dispose()
                 End If
         End Select
         threadSynchOutput = ""

@@ -326,6 +326,7 @@ Partial Public Class frmKalendar
                     If MessageBox.Show(ErrT & NR & "Chcete přejít do nastavení ukládání?", "Vzdálené ukládání", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         Dim Save As New frmSave
                         Save.ShowDialog(Me)
+                        Save.Dispose()
                         ' Cancelling the close keeps the form open so the upload can be retried
                         ' after changing the settings. Answering No lets the form close without
                         ' uploading.
@@ -358,6 +359,7 @@ Partial Public Class frmKalendar
     Private Sub smiEditace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiEditace.Click
         Dim frmEdt As New frmEditace
         frmEdt.ShowDialog(Me)
+        frmEdt.Dispose()
     End Sub
     Private Sub smiKonec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiKonec.Click
         Close()
@@ -365,10 +367,12 @@ Partial Public Class frmKalendar
     Private Sub smiUpominky_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiUpominky.Click
         Dim frmObv As New frmPoznamky
         frmObv.ShowDialog(Me)
+        frmObv.Dispose()
     End Sub
     Private Sub smiSluzby_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiSluzby.Click
         Dim frmSluz As New frmSluzby
         frmSluz.ShowDialog(Me)
+        frmSluz.Dispose()
     End Sub
     Private Sub smiTisk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiTisk.Click
         ' memoryImage must be filled before printing, because pdcTisk_PrintPage reads it. It is
@@ -384,6 +388,7 @@ Partial Public Class frmKalendar
             PrnDoc.Print()
         End If
         memoryImage.Dispose()
+        PrtPreview.Dispose()
     End Sub
     Private Sub smiZpatky_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles smiZpatky.Click
         TydenZpatky()
@@ -434,24 +439,29 @@ Partial Public Class frmKalendar
     Private Sub smiAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smiAbout.Click
         Dim frmVyr As New frmVyrobil
         frmVyr.ShowDialog(Me)
+        frmVyr.Dispose()
     End Sub
     Private Sub smiShortcuts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smiShortcuts.Click
         Dim frmKeys As New frmKeys
         frmKeys.ShowDialog(Me)
+        frmKeys.Dispose()
     End Sub
     Private Sub smiLaunch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smiLaunch.Click
         timShut.Enabled = False
         Dim frmSpust As New frmLaunch
         frmSpust.ShowDialog(Me)
+        frmSpust.Dispose()
         Text = MeCaption
     End Sub
     Private Sub smiSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smiSave.Click
         Dim frmSave As New frmSave
         frmSave.ShowDialog(Me)
+        frmSave.Dispose()
     End Sub
     Private Sub smiColours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smiColours.Click
         Dim frmBarva As New frmBarvy
         frmBarva.ShowDialog(Me)
+        frmBarva.Dispose()
         ChangeColours()
     End Sub
     ''' <summary>

@@ -10,7 +10,8 @@ Friend Class frmPoznamky
     Private Sub frmPoznamky_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Forms.frmKalendar.Icon
         My.Forms.frmKalendar.saveNotes()
-        dgvPoznamky.DataSource = setDatabaze.tbPoznamky
+        ' A view of its own: Mono's grid, once disposed, closes the view it showed.
+        dgvPoznamky.DataSource = New DataView(setDatabaze.tbPoznamky)
         dgvPoznamky.Columns("Poznamka").HeaderText = "Upomínka"
     End Sub
 
@@ -23,7 +24,7 @@ Friend Class frmPoznamky
     ''' back over the changes.
     ''' </summary>
     Private Sub frmPoznamky_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        BindingContext(setDatabaze.tbPoznamky).EndCurrentEdit()
+        BindingContext(dgvPoznamky.DataSource).EndCurrentEdit()
         My.Forms.frmKalendar.loadNotes()
     End Sub
 End Class
