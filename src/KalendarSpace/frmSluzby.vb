@@ -57,7 +57,10 @@ Friend Class frmSluzby
             ot.Title = "Vyber obrázek služby"
             If ot.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
             If ot.CheckFileExists = True Then
+                Dim oldImage As System.Drawing.Image = picV.Image
                 picV.Image = System.Drawing.Bitmap.FromFile(ot.FileName)
+                ' A replaced image read from a file is released; the default one belongs to frmKalendar.
+                If picV.Tag.ToString <> "" Then oldImage.Dispose()
                 picV.Tag = ot.FileName
             End If
         Catch
@@ -69,6 +72,7 @@ Friend Class frmSluzby
     End Sub
 
     Private Sub picB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picB.Click
+        If picV.Tag.ToString <> "" Then picV.Image.Dispose()
         picV.Tag = ""
         picV.Image = frmKalendar.picZ.Image
     End Sub
