@@ -31,6 +31,7 @@ Module clsNGSRegistry
         Try
             regKey = regKey.OpenSubKey(strKey, False)
         Catch
+            regKey = Nothing
         End Try
         If regKey Is Nothing Then
             bolOpened = False
@@ -53,6 +54,7 @@ Module clsNGSRegistry
         Try
             regKey = regKey.CreateSubKey(strKey)
         Catch
+            regKey = Nothing
         End Try
 
         If regKey Is Nothing Then
@@ -132,15 +134,17 @@ Module clsNGSRegistry
         Try
             regKey = regKey.OpenSubKey(strKey, True)
             If Not regKey Is Nothing Then
-                regKey.DeleteValue(strValName)
-                regKey.Flush()
-                regKey.Close()
-                regKey = Nothing
+                Try
+                    regKey.DeleteValue(strValName)
+                    regKey.Flush()
+                    DeleteValue = True
+                Finally
+                    regKey.Close()
+                    regKey = Nothing
+                End Try
             End If
         Catch
         End Try
-
-        DeleteValue = True
     End Function
 #End Region
 #Region "Hodnoty a klice"
@@ -212,7 +216,8 @@ Module clsNGSRegistry
             End If
             For Each strName In regKey.GetValueNames
                 objValue = ""
-                If LCase(CStr(regKey.GetValue(strName, objValue))).Contains(LCase(strVal)) = True Then
+                ' Binary and multi-string values have no text to search.
+                If Not TypeOf regKey.GetValue(strName) Is Array AndAlso LCase(CStr(regKey.GetValue(strName, objValue))).Contains(LCase(strVal)) = True Then
                     FindRegValue = strName
                     Exit For
                 End If
