@@ -50,6 +50,7 @@ namespace KalendarWpf
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
+				regKeys = null;
 				ProjectData.ClearProjectError();
 			}
 			bool DoesRegKeyExist;
@@ -79,6 +80,7 @@ namespace KalendarWpf
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
+				regKeys = null;
 				ProjectData.ClearProjectError();
 			}
 			bool CreateRegKey;
@@ -173,15 +175,23 @@ namespace KalendarWpf
 			else
 			{
 				RegistryKey rkDelValue = GetRegKey(lngrootkey);
+				DeleteValue = false;
 				try
 				{
 					rkDelValue = rkDelValue.OpenSubKey(strKey, true);
 					if (rkDelValue != null)
 					{
-						rkDelValue.DeleteValue(strValName);
-						rkDelValue.Flush();
-						rkDelValue.Close();
-						rkDelValue = null;
+						try
+						{
+							rkDelValue.DeleteValue(strValName);
+							rkDelValue.Flush();
+							DeleteValue = true;
+						}
+						finally
+						{
+							rkDelValue.Close();
+							rkDelValue = null;
+						}
 					}
 				}
 				catch (Exception ex)
@@ -189,7 +199,6 @@ namespace KalendarWpf
 					ProjectData.SetProjectError(ex);
 					ProjectData.ClearProjectError();
 				}
-				DeleteValue = true;
 			}
 			return DeleteValue;
 		}
