@@ -218,7 +218,7 @@ Partial Public Class frmKalendar
     Private Sub frmKalendar_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         ' Assumes Jmen has at least 368 entries, indexes 0 to 367.
-        For a = 0 To 367
+        For a = 0 To pocJmen
             cboJmen.Items.Add(Jmen(a).Jmeno)
         Next
 

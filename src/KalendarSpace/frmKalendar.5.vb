@@ -249,7 +249,7 @@ Partial Public Class frmKalendar
     findJmeno = ""
     ' Entries 0 to 367 are all scanned, so Jmen needs at least 368 items. Several names on the
     ' same date are joined with "/".
-    For a = 0 To 367
+    For a = 0 To pocJmen
       If Jmen(a).Den = nDen And Jmen(a).Mesic = nMesic Then
         If findJmeno <> "" Then findJmeno = findJmeno & "/"
         findJmeno = findJmeno & Jmen(a).Jmeno

@@ -233,7 +233,7 @@ Partial Public Class frmKalendar
         ' Needs at least 3 characters and an exact, case-insensitive name match. Jmen must hold at
         ' least 368 entries, indexes 0 to 367.
         If cboJmen.Text.Length < 3 Then Return
-        For i As Integer = 0 To 367
+        For i As Integer = 0 To pocJmen
             If Jmen(i).Jmeno.ToLower = cboJmen.Text.ToLower Then
                 ' While pres is 0 this name is refused with a message, and the cross stays.
                 If pres = 0 And cboJmen.Text.ToLower = "horymír" Then

@@ -138,7 +138,7 @@ Public Class frmSave
                 onoff(False)
                 ftpCon = New KFTP
                 Try
-                    If ftpCon.ConnectToServer(txtFTP.Text, CInt(nudPort.Value), If(cbxType.SelectedIndex = 1, 0, &H8000000), txtUser.Text, mtbPass.Text) Then
+                    If ftpCon.ConnectToServer(txtFTP.Text, CInt(nudPort.Value), If(cbxType.SelectedIndex = 1, KFTP.ConnectionModes.Active, KFTP.ConnectionModes.Passive), txtUser.Text, mtbPass.Text) Then
                         For Each sbd In dir
                             If sbd <> txtFTP.Text And sbd <> RemoteXmlName Then
                                 If Not ftpCon.SetWorkingDir(sbd) Then
