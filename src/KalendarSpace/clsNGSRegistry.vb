@@ -103,7 +103,7 @@ Module clsNGSRegistry
         Dim regKey As RegistryKey
 
         If Not DoesRegKeyExist(lngrootkey, strKey) Then
-            Return 0
+            Return False
         End If
 
         regKey = GetRegKey(lngrootkey)

@@ -237,13 +237,13 @@ out:
                         With dr
                             ' Every listed column must be present, and each colour value must
                             ' convert to Integer. Otherwise this line throws.
-                            setNastaveni.tbBarvy.AddtbBarvyRow(CStr(.Item("Name").ToString), _
+                            setNastaveni.tbBarvy.AddtbBarvyRow(.Item("Name").ToString, _
                             CInt(.Item("Mesic")), CInt(.Item("hlava")), CInt(.Item("Den")), _
                             CInt(.Item("Nazev")), CInt(.Item("Jmenin")), CInt(.Item("Naroz")), _
                             CInt(.Item("Poznam")), CInt(.Item("Svatky")), CInt(.Item("Pozadi")))
                             ' The combo box is kept in step with the table, so an imported profile
                             ' can be selected without calling LoadCombo.
-                            cbxProfil.Items.Add(CStr(.Item("Name").ToString))
+                            cbxProfil.Items.Add(.Item("Name").ToString)
                         End With
                     End If
                 Next

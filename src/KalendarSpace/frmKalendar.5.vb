@@ -37,7 +37,6 @@ Partial Public Class frmKalendar
   Public Sub Propocet()
     Dim ser, disser As Short
     Dim celtyden, zac As Date
-    Dim zal As String = ""
 
     ' Saves the notes while the text boxes still carry the old week's tags; loadNotes runs only
     ' after setTag has given every row its new date.
@@ -95,7 +94,6 @@ Partial Public Class frmKalendar
     ' Pokud se mění rok
     If Year(zac) <> Year(celtyden) Then lblRok.Text = Year(zac) & " / " & Strings.Right(CStr(Year(celtyden)), 2)
 
-    Dim subor As Integer = FreeFile()
     i = 1
 
     Do While i <= 7
@@ -121,13 +119,9 @@ Partial Public Class frmKalendar
       Dim db As dsDatabaze.tbNarozeninyRow
       For Each db In setDatabaze.tbNarozeniny
         If db.Datum.Day = celtyden.Day And db.Datum.Month = celtyden.Month Then
-          Dim zal1 As String
-          Dim font1 As Drawing.FontStyle = Drawing.FontStyle.Bold
-          Dim size1 As Integer = 12
           ' Several birthdays on one day are appended to the same label, with the age in the
           ' year of the shown day.
-          zal1 = getText("narozeniny", i) & " " & db.Jmeno & " (" & CStr(celtyden.Year - db.Datum.Year) & ")"
-          setText("narozeniny", i, zal1)
+          setText("narozeniny", i, getText("narozeniny", i) & " " & db.Jmeno & " (" & CStr(celtyden.Year - db.Datum.Year) & ")")
         End If
       Next
 
@@ -144,7 +138,6 @@ Partial Public Class frmKalendar
 
   Private Function Svatek(ByRef konDnu As Short, ByRef konMesicu As Short) As String
     Dim b, c, d, e As Single
-    Dim nboPes As Integer
     Dim g, h, i, k, j As Single
     Dim nbo As Integer
     Dim rok, m As Single
@@ -167,7 +160,7 @@ Partial Public Class frmKalendar
     If konDnu = 12 And konMesicu = 3 Then Svatek = "Den vstupu ČR do NATO (významný den)"
     If konDnu = 28 And konMesicu = 10 Then Svatek = "Den vzniku samostatného československého státu"
     If konDnu = 1 And konMesicu = 5 Then Svatek = "Svátek práce"
-    If konDnu = 8 And konMesicu = 5 Then nboPes = 1 : Svatek = "Den osvobození od fašismu"
+    If konDnu = 8 And konMesicu = 5 Then Svatek = "Den osvobození od fašismu"
     If konDnu = 5 And konMesicu = 5 Then Svatek = "Květnové povstání českého lidu (významný den)"
     If konDnu = 1 And konMesicu = 6 Then Svatek = "Svátek dětí"
     If konDnu = 16 And konMesicu = 6 Then Svatek = "Den otců"
@@ -236,11 +229,9 @@ Partial Public Class frmKalendar
   End Function
 
   Private Function Count(ByVal x2 As Single, ByVal Y As Single) As Single
-    Dim a1 As Single
     ' Remainder of x2 divided by Y, worked in Single; the added 0.1 stops a result just under a
     ' whole number from truncating one too low. Count(2024, 19) gives 10.
-    a1 = Int(((x2 / Y) - Int(x2 / Y)) * Y + 0.1)
-    Count = a1
+    Count = Int(((x2 / Y) - Int(x2 / Y)) * Y + 0.1)
   End Function
 
   ' Funkce pro zjištění jména podle dne a měsíce svátku:

@@ -242,7 +242,7 @@ Partial Public Class frmKalendar
                 End If
                 picJmen.Image = My.Resources._16Checked
                 ' The name day is placed in the year currently shown.
-                changeNewDate(DateSerial(Year(datumTed), CInt(Jmen(i).Mesic), CInt(Jmen(i).Den)))
+                changeNewDate(DateSerial(Year(datumTed), Jmen(i).Mesic, Jmen(i).Den))
                 Exit For
             End If
         Next

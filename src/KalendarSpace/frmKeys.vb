@@ -32,7 +32,7 @@ Friend Class frmKeys
 
             ' Capture is released first so that the press goes to the system.
             ReleaseCapture()
-            SendMessage(Me.Handle.ToInt32, CInt(WM_NCLBUTTONDOWN), CInt(HTCAPTION), 0)
+            SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, HTCAPTION, 0)
 
             Me.BackColor = Color.Lavender
 

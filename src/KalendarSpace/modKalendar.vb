@@ -125,7 +125,7 @@ Module modKalendar
         oInfo = New System.IO.FileInfo(FullNamePath)
         Try
             If oInfo.Exists = True Then oInfo.Delete()
-            KillFile = 1
+            KillFile = True
         Catch ex As Exception
             If Info = True Then MsgBox(ex.Message, vbExclamation, ex.Source)
         End Try
