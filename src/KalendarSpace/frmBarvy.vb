@@ -148,11 +148,11 @@ Public Class frmBarvy
     Private Sub miAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miAdd.Click
         Dim input As String = ""
         Dim msg As String = ""
-        Dim existata As Boolean
+        Dim unique As Boolean
         ' The prompt repeats until the name is unique ignoring case. The previous entry is offered
         ' again, and the duplicate notice is prefixed.
         Do
-            existata = True
+            unique = True
             input = InputBox(msg & "Vložte název nového profilu barev: ", _
                                "Profil barev", input)
             ' InputBox returns "" on Cancel as well, so both an empty entry and Cancel leave
@@ -163,12 +163,12 @@ Public Class frmBarvy
                 For Each brv As dsNastaveni.tbBarvyRow In setNastaveni.tbBarvy
                     If brv.Name.ToLower = input.ToLower Then
                         msg = "Název již existuje." & NR & NR
-                        existata = False
+                        unique = False
                         Exit For
                     End If
                 Next
             End If
-        Loop Until existata
+        Loop Until unique
 
         Dim newRow As dsNastaveni.tbBarvyRow = setNastaveni.tbBarvy.NewtbBarvyRow
         newRow.Name = input
@@ -213,7 +213,7 @@ out:
         OpDlg.CheckFileExists = True
         If OpDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim CBarvySet As New DataSet
-            Dim iRows As Boolean, iAdd As Integer
+            Dim isNew As Boolean, iAdd As Integer
             ' A file containing a DTD throws instead of being processed, and external references
             ' are not resolved.
             Using rdr As Xml.XmlReader = Xml.XmlReader.Create(OpDlg.FileName, New Xml.XmlReaderSettings With {.DtdProcessing = Xml.DtdProcessing.Prohibit, .XmlResolver = Nothing})
@@ -223,16 +223,16 @@ out:
             ' check.
             If CBarvySet.Tables.Contains("tbBarvy") Then
                 For Each dr As DataRow In CBarvySet.Tables("tbBarvy").Rows
-                    iRows = True
+                    isNew = True
                     For Each brv As dsNastaveni.tbBarvyRow In setNastaveni.tbBarvy
                         ' Names are compared case-insensitively, so a profile whose name already
                         ' exists in any casing is skipped and not counted.
                         If dr.Item("Name").ToString.ToLower = brv.Name.ToLower Then
-                            iRows = False
+                            isNew = False
                             Exit For
                         End If
                     Next
-                    If iRows Then
+                    If isNew Then
                         iAdd += 1
                         With dr
                             ' Every listed column must be present, and each colour value must

@@ -16,15 +16,15 @@ Partial Public Class frmKalendar
         ' bound equals the number of differences.
         ReDim Synchronizing(0)
         'rozsifrovat
-        Dim AESSS As New StringEncryption("")
-        SynchAcc = AESSS.Decrypt(setNastaveni.tbNastaveni(0).Password)
+        Dim Encryption As New StringEncryption("")
+        SynchAcc = Encryption.Decrypt(setNastaveni.tbNastaveni(0).Password)
         ' The file key is the decrypted account password plus the fixed suffix from AddPartPass.
         ' FormClosing derives it the same way, so both places must stay in step or the remote file
         ' cannot be read back.
-        Dim SS As New FileEncryption(AddPartPass(SynchAcc))
+        Dim FileCrypt As New FileEncryption(AddPartPass(SynchAcc))
         ' Decrypts into a side file, deletes the encrypted one and renames, so xmlRemote holds
         ' plain XML until it is deleted below.
-        SS.Decrypt(xmlRemote, xmlRemote & "2")
+        FileCrypt.Decrypt(xmlRemote, xmlRemote & "2")
         'smazat puvodni
         KillFile(xmlRemote, True)
         Rename(xmlRemote & "2", xmlRemote)
@@ -276,8 +276,8 @@ Partial Public Class frmKalendar
 
                 Dim FTPU As New KFTP
                 Try
-                    Dim AESS As New StringEncryption("")
-                    Dim password As String = AESS.Decrypt(.Password)
+                    Dim Encryption As New StringEncryption("")
+                    Dim password As String = Encryption.Decrypt(.Password)
                     ' ConnType 1 selects active mode and any other value selects passive.
                     If FTPU.ConnectToServer(.FTPserver, .ConnPort, If(.ConnType = 1, KFTP.ConnectionModes.Active, KFTP.ConnectionModes.Passive), .Username, password) Then
                         For Each pth As String In setpath
@@ -302,8 +302,8 @@ Partial Public Class frmKalendar
                     ' Uses the same key derivation as proSynchronize. The plain XML is encrypted
                     ' into a side file, the plain file is deleted, and the encrypted file takes
                     ' its name.
-                    Dim SS As New FileEncryption(AddPartPass(password))
-                    SS.Encrypt(xmlRemote, xmlRemote & "2")
+                    Dim FileCrypt As New FileEncryption(AddPartPass(password))
+                    FileCrypt.Encrypt(xmlRemote, xmlRemote & "2")
                     '<smazat lokalni xml>
                     KillFile(xmlRemote, True)
                     '</smazat lokalni xml>

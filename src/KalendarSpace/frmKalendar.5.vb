@@ -193,13 +193,13 @@ Partial Public Class frmKalendar
     g = Int((8 * d + 13) / 25)
     h = Int(d / 4)
 
-    a = Count(rok, 19)
-    b = Count(rok, 4)
-    c = Count(rok, 7)
-    e = Count(15 - g + d - h, 30) + (19 * a)
-    j = Count(e, 30)
-    e = Count(4 + d - h, 7) + (2 * b) + (4 * c) + (6 * j)
-    i = Count(e, 7)
+    a = Zbytek(rok, 19)
+    b = Zbytek(rok, 4)
+    c = Zbytek(rok, 7)
+    e = Zbytek(15 - g + d - h, 30) + (19 * a)
+    j = Zbytek(e, 30)
+    e = Zbytek(4 + d - h, 7) + (2 * b) + (4 * c) + (6 * j)
+    i = Zbytek(e, 7)
 
     'Datum Velikonoc
     k = 3
@@ -228,10 +228,10 @@ Partial Public Class frmKalendar
     End If
   End Function
 
-  Private Function Count(ByVal x2 As Single, ByVal Y As Single) As Single
+  Private Function Zbytek(ByVal x2 As Single, ByVal Y As Single) As Single
     ' Remainder of x2 divided by Y, worked in Single; the added 0.1 stops a result just under a
-    ' whole number from truncating one too low. Count(2024, 19) gives 10.
-    Count = Int(((x2 / Y) - Int(x2 / Y)) * Y + 0.1)
+    ' whole number from truncating one too low. Zbytek(2024, 19) gives 10.
+    Zbytek = Int(((x2 / Y) - Int(x2 / Y)) * Y + 0.1)
   End Function
 
   ' Funkce pro zjištění jména podle dne a měsíce svátku:

@@ -20,7 +20,7 @@ Partial Public Class frmKalendar
         With setDatabaze.tbPoznamky
             For a = 1 To 7
                 dtDatum = getTag(a)
-                Dim TagOfTextBox As String = getText("poznamky", a)
+                Dim TextOfTextBox As String = getText("poznamky", a)
                 Dim RowNote As dsDatabaze.tbPoznamkyRow
                 ' FindByDatum looks up by primary key, so there is at most one note row per date.
                 RowNote = .FindByDatum(dtDatum)
@@ -28,7 +28,7 @@ Partial Public Class frmKalendar
                 ' differs from the textbox beyond letter case, an empty textbox included, wins and
                 ' overwrites the textbox. Otherwise the textbox text is written to the row,
                 ' including changes of case only.
-                If TagOfTextBox = "" Then
+                If TextOfTextBox = "" Then
                     'Note is empty
                     If Not IsNothing(RowNote) Then
                         'Note is empty and the row is present, so :
@@ -38,15 +38,15 @@ Partial Public Class frmKalendar
                     '-note is NOT empty
                     If IsNothing(RowNote) Then
                         'Note is not empty and the row is NOT present, so :
-                        .AddtbPoznamkyRow(dtDatum, TagOfTextBox)
+                        .AddtbPoznamkyRow(dtDatum, TextOfTextBox)
                     Else
                         'Note is not empty and the row is present
-                        If Synch And Not RowNote.Poznamka.ToLower = TagOfTextBox.ToLower Then
+                        If Synch And Not RowNote.Poznamka.ToLower = TextOfTextBox.ToLower Then
                             'From activate or locked the row.
                             setText("poznamky", a, RowNote.Poznamka)
                         Else
                             'Keep the row in line with the textbox
-                            RowNote.Poznamka = TagOfTextBox
+                            RowNote.Poznamka = TextOfTextBox
                         End If
                     End If
                 End If
@@ -75,7 +75,7 @@ Partial Public Class frmKalendar
         Next
     End Sub
 
-    Private Sub _txtPoznamky_1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _txtPoznamky_1.MouseWheel, _txtPoznamky_2.MouseWheel, _txtPoznamky_3.MouseWheel, _txtPoznamky_4.MouseWheel, _txtPoznamky_5.MouseWheel, _txtPoznamky_6.MouseWheel, _txtPoznamky_7.MouseWheel
+    Private Sub txtPoznamky_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _txtPoznamky_1.MouseWheel, _txtPoznamky_2.MouseWheel, _txtPoznamky_3.MouseWheel, _txtPoznamky_4.MouseWheel, _txtPoznamky_5.MouseWheel, _txtPoznamky_6.MouseWheel, _txtPoznamky_7.MouseWheel
         ' Wheel down (negative delta) moves forward. A zero delta does nothing.
         If e.Delta < 0 Then
             'Next week

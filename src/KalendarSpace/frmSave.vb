@@ -27,9 +27,9 @@ Public Class frmSave
             If .IsPasswordNull Then
                 mtbPass.Text = ""
             Else
-                Dim crptstr As StringEncryption
-                crptstr = New StringEncryption("")
-                mtbPass.Text = crptstr.Decrypt(.Password)
+                Dim Encryption As StringEncryption
+                Encryption = New StringEncryption("")
+                mtbPass.Text = Encryption.Decrypt(.Password)
             End If
 
             cbxType.SelectedIndex = .ConnType
@@ -117,7 +117,7 @@ Public Class frmSave
 
         Dim dir() As String
         Dim ftpCon As KFTP
-        Dim KrpStr As StringEncryption
+        Dim Encryption As StringEncryption
         Dim found As Boolean
         Dim tstStr As String
         Dim sbd As String
@@ -168,8 +168,8 @@ Public Class frmSave
                     .SaveNetwork = True
                     .FTPserver = txtFTP.Text
                     .Username = txtUser.Text
-                    KrpStr = New StringEncryption("")
-                    .Password = KrpStr.Encrypt(mtbPass.Text)
+                    Encryption = New StringEncryption("")
+                    .Password = Encryption.Encrypt(mtbPass.Text)
                     .ConnType = cbxType.SelectedIndex
                     .ConnPort = CInt(nudPort.Value)
                     .ConnString = txtNetwork.Text
