@@ -5,17 +5,17 @@ Namespace KalendarSpace
 Partial Public Class frmKalendar
     Inherits System.Windows.Forms.Form
 
-#Region "Kód formuláře5-"
+#Region "Kód formuláře"
     Public WithEvents cboJmen As System.Windows.Forms.ComboBox
     Public WithEvents cboNaroz As System.Windows.Forms.ComboBox
 #End Region
 
-#Region "Sdílená proměnná8+-"
+#Region "Sdílená proměnná"
     ReadOnly ZJShareMem As New SharedMemory
     Dim nornenexSMok As Boolean = True
 #End Region
 
-#Region "Konstruktor9---"
+#Region "Konstruktor"
     Public Sub New()
         Dim OSName As String = My.Computer.Info.OSFullName
 

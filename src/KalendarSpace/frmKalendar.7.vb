@@ -249,7 +249,7 @@ Partial Public Class frmKalendar
     End Sub
 #End Region
 
-#Region "cboName"
+#Region "cboNaroz"
     Private Sub cboNaroz_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboNaroz.TextChanged
         picNaroz.Image = My.Resources._17Crossed
         ' Jumps only when exactly one birthday name starts with the text. A second match leaves
