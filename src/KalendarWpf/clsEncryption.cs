@@ -1,5 +1,3 @@
-using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.IO;
 using System.Security.Cryptography;
@@ -20,29 +18,26 @@ namespace KalendarWpf
             iv = null;
             aesCSP = new AesCryptoServiceProvider();
             sPassword = Password;
-            int num = 0;
-            int blockSize;
-            byte[] salt;
-            Rfc2898DeriveBytes rfc2898DeriveByte;
-            int num1 = 1024;
+            int keySize = 0;
+            int size = 1024;
             do
             {
-                if (!this.aesCSP.ValidKeySize(num1))
+                if (!this.aesCSP.ValidKeySize(size))
                 {
-                    num1 = checked(num1 + -1);
+                    size = checked(size + -1);
                 }
                 else
                 {
-                    num = num1;
+                    keySize = size;
                     break;
                 }
             }
-            while (num1 >= 1);
-            blockSize = this.aesCSP.BlockSize;
-            salt = new byte[] { 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14 };
-            rfc2898DeriveByte = new Rfc2898DeriveBytes(this.sPassword, salt, 1000);
-            this.key = rfc2898DeriveByte.GetBytes(checked((int)Math.Round((double)num / 8)));
-            this.iv = rfc2898DeriveByte.GetBytes(checked((int)Math.Round((double)blockSize / 8)));
+            while (size >= 1);
+            byte[] salt = new byte[] { 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14 };
+            Rfc2898DeriveBytes rfc2898DeriveByte = new Rfc2898DeriveBytes(this.sPassword, salt, 1000);
+            // Key and block sizes in bits are whole bytes.
+            this.key = rfc2898DeriveByte.GetBytes(keySize / 8);
+            this.iv = rfc2898DeriveByte.GetBytes(this.aesCSP.BlockSize / 8);
         }
         public string EncryptString(string in_string)
         {
@@ -70,7 +65,6 @@ namespace KalendarWpf
         }
         private string EncryptString_Aes(bool bEncrypt, string sText)
         {
-            string str;
             if (!bEncrypt)
             {
                 ICryptoTransform cryptoTransform = this.aesCSP.CreateDecryptor(this.key, this.iv);
@@ -82,46 +76,41 @@ namespace KalendarWpf
                         {
                             using (StreamReader streamReader = new StreamReader(cryptoStream))
                             {
-                                str = streamReader.ReadToEnd();
-                                return str;
+                                return streamReader.ReadToEnd();
                             }
                         }
                     }
                 }
-                catch (Exception ex)
+                catch
                 {
-                    ProjectData.SetProjectError(ex);
-                    ProjectData.ClearProjectError();
                 }
                 finally
                 {
                     cryptoTransform.Dispose();
                 }
-                str = "";
-                return str;
+                return "";
             }
-            ICryptoTransform cryptoTransform1 = this.aesCSP.CreateEncryptor(this.key, this.iv);
-            MemoryStream memoryStream1 = new MemoryStream();
-            using (CryptoStream cryptoStream1 = new CryptoStream(memoryStream1, cryptoTransform1, CryptoStreamMode.Write))
+            ICryptoTransform encryptor = this.aesCSP.CreateEncryptor(this.key, this.iv);
+            MemoryStream encrypted = new MemoryStream();
+            using (CryptoStream encryptStream = new CryptoStream(encrypted, encryptor, CryptoStreamMode.Write))
             {
-                using (StreamWriter streamWriter = new StreamWriter(cryptoStream1))
+                using (StreamWriter streamWriter = new StreamWriter(encryptStream))
                 {
                     streamWriter.Write(sText);
                 }
             }
-            cryptoTransform1.Dispose();
-            str = Convert.ToBase64String(memoryStream1.ToArray());
-            return str;
+            encryptor.Dispose();
+            return Convert.ToBase64String(encrypted.ToArray());
         }
         private void CryptFile(bool bEncrypt, string in_file, string out_file)
         {
             try
             {
-                using (FileStream fileStream = new FileStream(in_file, FileMode.Open, FileAccess.Read))
+                using (FileStream input = new FileStream(in_file, FileMode.Open, FileAccess.Read))
                 {
-                    using (FileStream fileStream1 = new FileStream(out_file, FileMode.Create, FileAccess.Write))
+                    using (FileStream output = new FileStream(out_file, FileMode.Create, FileAccess.Write))
                     {
-                        this.CryptStream(bEncrypt, fileStream, fileStream1);
+                        this.CryptStream(bEncrypt, input, output);
                     }
                 }
             }
@@ -147,16 +136,15 @@ namespace KalendarWpf
             {
                 using (CryptoStream cryptoStream = new CryptoStream(out_stream, cryptoTransform, CryptoStreamMode.Write))
                 {
-                    byte[] numArray = new byte[1025];
+                    byte[] buffer = new byte[1025];
                     while (true)
                     {
-                        int num = in_stream.Read(numArray, 0, 1024);
-                        int num1 = num;
-                        if (num == 0)
+                        int count = in_stream.Read(buffer, 0, 1024);
+                        if (count == 0)
                         {
                             break;
                         }
-                        cryptoStream.Write(numArray, 0, num1);
+                        cryptoStream.Write(buffer, 0, count);
                     }
                 }
             }
@@ -164,7 +152,6 @@ namespace KalendarWpf
             {
                 cryptoTransform.Dispose();
             }
-            return;
         }
         private MemoryStream CryptStream(bool bEncrypt, MemoryStream in_stream)
         {

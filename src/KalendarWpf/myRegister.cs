@@ -12,24 +12,23 @@ namespace KalendarWpf
 		private static RegistryKey GetRegKey(int lngRoot)
 		{
 			RegistryKey GetRegKey;
-			int rootKey = lngRoot;
-			if (rootKey == 0)
+			if (lngRoot == 0)
 			{
 				GetRegKey = Registry.ClassesRoot;
 			}
-			else if (rootKey == 1)
+			else if (lngRoot == 1)
 			{
 				GetRegKey = Registry.CurrentConfig;
 			}
-			else if (rootKey == 2)
+			else if (lngRoot == 2)
 			{
 				GetRegKey = Registry.CurrentUser;
 			}
-			else if (rootKey == 5)
+			else if (lngRoot == 5)
 			{
 				GetRegKey = Registry.PerformanceData;
 			}
-			else if (rootKey == 6)
+			else if (lngRoot == 6)
 			{
 				GetRegKey = Registry.Users;
 			}
@@ -47,11 +46,9 @@ namespace KalendarWpf
 			{
 				regKeys = regKeys.OpenSubKey(strKey, false);
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				regKeys = null;
-				ProjectData.ClearProjectError();
 			}
 			bool DoesRegKeyExist;
 			if (regKeys == null)
@@ -77,11 +74,9 @@ namespace KalendarWpf
 			{
 				regKeys = regKeys.CreateSubKey(strKey);
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				regKeys = null;
-				ProjectData.ClearProjectError();
 			}
 			bool CreateRegKey;
 			if (regKeys == null)
@@ -109,31 +104,27 @@ namespace KalendarWpf
 				}
 			}
 			RegistryKey regKeys = GetRegKey(lngrootkey);
-			bool boolReturnValue;
 			try
 			{
 				regKeys = regKeys.OpenSubKey(strKey, true);
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
-				boolReturnValue = false;
+				CreateValue = false;
 				regKeys = null;
-				ProjectData.ClearProjectError();
 			}
 			if (regKeys != null)
 			{
 				regKeys.SetValue(strValName, objVal);
 				regKeys.Flush();
-				boolReturnValue = true;
+				CreateValue = true;
 				regKeys.Close();
 				regKeys = null;
 			}
 			else
 			{
-				boolReturnValue = false;
+				CreateValue = false;
 			}
-			CreateValue = boolReturnValue;
 			return CreateValue;
 		}
 
@@ -194,10 +185,8 @@ namespace KalendarWpf
 						}
 					}
 				}
-				catch (Exception ex)
+				catch
 				{
-					ProjectData.SetProjectError(ex);
-					ProjectData.ClearProjectError();
 				}
 			}
 			return DeleteValue;
@@ -222,11 +211,9 @@ namespace KalendarWpf
 					regKeys = null;
 				}
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				QueryRegValue = "";
-				ProjectData.ClearProjectError();
 			}
 			return QueryRegValue;
 		}
@@ -251,11 +238,9 @@ namespace KalendarWpf
 					regKey.Close();
 				}
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				QueryRegNames = arrNames;
-				ProjectData.ClearProjectError();
 			}
 			return QueryRegNames;
 		}
@@ -280,11 +265,9 @@ namespace KalendarWpf
 					regKey.Close();
 				}
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				QueryRegKeys = arrNames;
-				ProjectData.ClearProjectError();
 			}
 			return QueryRegKeys;
 		}
@@ -305,8 +288,7 @@ namespace KalendarWpf
 				while (icount < arrRegEntries.Length)
 				{
 					string strEntry = arrRegEntries[icount];
-					string strDefault = "";
-					if (Strings.LCase(Conversions.ToString(regKeys.GetValue(strEntry, strDefault))).Contains(Strings.LCase(strVal)))
+					if (Strings.LCase(Conversions.ToString(regKeys.GetValue(strEntry, ""))).Contains(Strings.LCase(strVal)))
 					{
 						FindRegValue = strEntry;
 						break;
@@ -316,10 +298,8 @@ namespace KalendarWpf
 				regKeys.Close();
 				regKeys = null;
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
-				ProjectData.ClearProjectError();
 			}
 			return FindRegValue;
 		}

@@ -25,13 +25,10 @@ namespace KalendarWpf
 				{
 					System.Diagnostics.Process.Start(Link);
 				}
-				catch (Exception ex)
+				catch
 				{
-					ProjectData.SetProjectError(ex);
 					wpfDialog errDialog = new wpfDialog(Wnd, "Není nastaven výchozí webový nebo emailový klient v systému.", "Spuštění odkazu", "chyba", "Zavřít", "", false, false, "", 30, false);
 					errDialog.ShowDialog();
-					ProjectData.ClearProjectError();
-					return;
 				}
 			}
 		}
@@ -64,14 +61,10 @@ namespace KalendarWpf
 		// Převede bytes na text
 		public static string FromBytes(byte[] arrBytes)
 		{
-			int i;
-			int loopTo;
 			string Bytes = "";
-			int loopTo1 = Information.LBound(arrBytes, 1);
-			loopTo = Information.UBound(arrBytes, 1);
-			for (i = loopTo1; i <= loopTo; i = checked(i+1))
+			for (int i = Information.LBound(arrBytes, 1); i <= Information.UBound(arrBytes, 1); i = checked(i+1))
 			{
-				Bytes += Conversions.ToString(Strings.Chr((int)arrBytes[i]));
+				Bytes += Conversions.ToString(Strings.Chr(arrBytes[i]));
 			}
 			return Bytes;
 		}
@@ -79,13 +72,13 @@ namespace KalendarWpf
 		// Načte textový resource do stringu
 		public static string ResourceToString(string Resource)
 		{
-			Stream ResoureStream = Assembly.GetExecutingAssembly().GetManifestResourceStream("ZarukyWpf." + Resource + ".txt");
+			Stream ResourceStream = Assembly.GetExecutingAssembly().GetManifestResourceStream("ZarukyWpf." + Resource + ".txt");
 
 			// Resource se načte do pole bytes
-			BinaryReader BinaryResource = new BinaryReader(ResoureStream);
-			byte[] Bytes = BinaryResource.ReadBytes(checked((int)ResoureStream.Length));
+			BinaryReader BinaryResource = new BinaryReader(ResourceStream);
+			byte[] Bytes = BinaryResource.ReadBytes(checked((int)ResourceStream.Length));
 			BinaryResource.Close();
-			ResoureStream.Close();
+			ResourceStream.Close();
 
 			// Vrátí se jako string
 			return FromBytes(Bytes);
@@ -171,11 +164,9 @@ namespace KalendarWpf
 				var btText = Convert.FromBase64String(Text);
 				Decrypt = new UTF8Encoding().GetString(DES.CreateDecryptor().TransformFinalBlock(btText, 0, btText.Length));
 			}
-			catch (Exception ex)
+			catch
 			{
-				ProjectData.SetProjectError(ex);
 				Decrypt = "";
-				ProjectData.ClearProjectError();
 			}
 			return Decrypt;
 		}
