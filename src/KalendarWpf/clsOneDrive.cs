@@ -14,7 +14,7 @@ namespace KalendarWpf
 {
     class clsOneDrive
     {
-        #region Public EvenyHandlers
+        #region Public EventHandlers
 
         public delegate void TokenReceivedEventHandler(clsToken TokenData);
         public delegate void UserReceivedEventHandler(clsUser User);
@@ -110,7 +110,7 @@ namespace KalendarWpf
             Wf.Owner = Wnd;
             Wf.ShowDialog();
             if (!string.IsNullOrEmpty(Wf.auth_code))
-                WebClientConstuctor(accessTokenUrl + Wf.auth_code);
+                RequestToken(accessTokenUrl + Wf.auth_code);
         }
 
         /// <summary>
@@ -123,7 +123,7 @@ namespace KalendarWpf
             // Without a saved refresh token only a new interactive sign-in can recover, so the
             // task ends here as failed.
             if (!string.IsNullOrEmpty(Application.myGlobal.drSet.RefreshToken))
-                WebClientConstuctor(refreshTokenUrl + Application.myGlobal.drSet.RefreshToken);
+                RequestToken(refreshTokenUrl + Application.myGlobal.drSet.RefreshToken);
             else
             {
                 IsBusy = false;
@@ -134,17 +134,17 @@ namespace KalendarWpf
             }
         }
 
-        private void WebClientConstuctor(string Url)
+        private void RequestToken(string Url)
         {
             WebClient webClient = new WebClient();
-            webClient.DownloadStringCompleted += client_DownloadStringCompleted;
+            webClient.DownloadStringCompleted += token_DownloadStringCompleted;
             webClient.DownloadStringAsync(new Uri(Url)); 
         }
 
         /// <summary>
         /// Shared completion for both the authorization-code and refresh-token exchanges.
         /// </summary>
-        private void client_DownloadStringCompleted(object sender, DownloadStringCompletedEventArgs e)
+        private void token_DownloadStringCompleted(object sender, DownloadStringCompletedEventArgs e)
         {
             if (e.Error != null)
             { //chyba
@@ -211,7 +211,7 @@ namespace KalendarWpf
                 RefreshToken();
                 return;
             }
-            WebClientConstuctor2(apiUrl + "me?access_token=" + Token);
+            StartUserRequest(apiUrl + "me?access_token=" + Token);
         }
 
         /// <summary>
@@ -233,14 +233,14 @@ namespace KalendarWpf
             }
         }
 
-        private void WebClientConstuctor2(string requestUrl)
+        private void StartUserRequest(string requestUrl)
         {
             WebClient webClient = new WebClient();
-            webClient.DownloadStringCompleted += client_DownloadStringCompleted2;
+            webClient.DownloadStringCompleted += user_DownloadStringCompleted;
             webClient.DownloadStringAsync(new Uri(requestUrl)); 
         }
 
-        private void client_DownloadStringCompleted2(object sender, DownloadStringCompletedEventArgs e)
+        private void user_DownloadStringCompleted(object sender, DownloadStringCompletedEventArgs e)
         {
             if (e.Error != null)
             {
@@ -308,9 +308,9 @@ namespace KalendarWpf
             }
             IsBusy = false;
             JavaScriptSerializer oJson = new JavaScriptSerializer();
-            clsID facilityJson = oJson.Deserialize<clsID>(Encoding.UTF8.GetString(e.Result));
+            clsID FileData = oJson.Deserialize<clsID>(Encoding.UTF8.GetString(e.Result));
             if (FileUploaded != null)
-                FileUploaded(facilityJson);
+                FileUploaded(FileData);
         }
 
         /// <summary>
@@ -369,7 +369,7 @@ namespace KalendarWpf
             WebClient webClient = new WebClient();
             webClient.Headers.Add("Content-Type", "");
             webClient.Headers.Add("Method", "GET");
-            webClient.DownloadStringCompleted += client_DownloadStringCompleted3;
+            webClient.DownloadStringCompleted += list_DownloadStringCompleted;
             webClient.DownloadStringAsync(new Uri(requestUrl));
         }
 
@@ -377,7 +377,7 @@ namespace KalendarWpf
         /// Each listing either hands off to the next step through CheckData or ends the task.
         /// IsBusy is cleared only on the ending path.
         /// </summary>
-        private void client_DownloadStringCompleted3(object sender, DownloadStringCompletedEventArgs e)
+        private void list_DownloadStringCompleted(object sender, DownloadStringCompletedEventArgs e)
         {
             if (e.Error != null)
             {
