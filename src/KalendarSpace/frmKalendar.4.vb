@@ -11,17 +11,17 @@ Partial Public Class frmKalendar
     ''' without Change. No local value is overwritten here.
     ''' </summary>
     Public Sub proSynchronize()
-        Dim SynchAcc As String
+        Dim password As String
         ' Slot 0 is left empty and every recorded difference is appended after it, so the upper
         ' bound equals the number of differences.
         ReDim Synchronizing(0)
         'rozsifrovat
         Dim Encryption As New StringEncryption("")
-        SynchAcc = Encryption.Decrypt(setNastaveni.tbNastaveni(0).Password)
+        password = Encryption.Decrypt(setNastaveni.tbNastaveni(0).Password)
         ' The file key is the decrypted account password plus the fixed suffix from AddPartPass.
         ' FormClosing derives it the same way, so both places must stay in step or the remote file
         ' cannot be read back.
-        Dim FileCrypt As New FileEncryption(AddPartPass(SynchAcc))
+        Dim FileCrypt As New FileEncryption(AddPartPass(password))
         ' Decrypts into a side file, deletes the encrypted one and renames, so xmlRemote holds
         ' plain XML until it is deleted below.
         FileCrypt.Decrypt(xmlRemote, xmlRemote & "2")

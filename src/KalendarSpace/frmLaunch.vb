@@ -28,9 +28,9 @@ Public Class frmLaunch
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim tmpStr As String
+        Dim CommandLine As String
         Dim KeyStr As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
-        tmpStr = Application.ExecutablePath & " -win"
+        CommandLine = Application.ExecutablePath & " -win"
         ' Cleared first, so a failed registry write below leaves Launch at 0 with the dialog still
         ' open, and Never keeps it at 0.
         setNastaveni.tbNastaveni(0).Launch = 0
@@ -45,7 +45,7 @@ Public Class frmLaunch
             Exit Sub
         End If
         Try
-            clsNGSRegistry.CreateValue(2, KeyStr, "nornenexKalendar", tmpStr)
+            clsNGSRegistry.CreateValue(2, KeyStr, "nornenexKalendar", CommandLine)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Me.Text)
             Exit Sub
